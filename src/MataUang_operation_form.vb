@@ -85,7 +85,7 @@ Public Class MataUang_operation_form
             lib_currency.set_data(txtId.Text, txtNama.Text, txtKursBank.Value, txtKursPajak.Value, lib_reform.SetBooleanToYN(chkAktivasi.Checked), int_operation)
             ' Only the exact result "SUKSES" counts as success; otherwise the form stays open with
             ' the user's input so they can retry.
-            If lib_currency.ret_hasil() <> "SUKSES" Then
+            If lib_currency.ret_hasil <> "SUKSES" Then
                 MsgBox("Error : " & int_operation & " gagal." & vbCrLf & "Hubungi administrator.", MsgBoxStyle.Critical, var_software_nama)
             Else
                 Me.Close()
