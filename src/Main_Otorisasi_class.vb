@@ -13,4 +13,14 @@ Public Class Main_Otorisasi_class
             items(i).Enabled = tbl.Rows.Count > 0 AndAlso lib_reform.SetYNToBoolean(tbl.Rows(0).Item("cmd_" & (i + 1)))
         Next
     End Sub
+
+    ''' <summary>
+    ''' Shows the menu of a rights tab only when the user's group holds that tab in tb_set_oto_tab.
+    ''' </summary>
+    Public Sub get_otorisasi_tab(ByVal id_tab As String, ByVal item As ToolStripItem)
+        Dim tbl As New DataTable
+        lib_data_remote.GetExecute("SELECT id_tab FROM tb_set_oto_tab WHERE id_group = @p0 AND id_software = @p1 AND id_tab = @p2", _
+                                   {var_user_group_id, var_software_id, id_tab}, ret_hasil, tbl)
+        item.Visible = tbl.Rows.Count > 0
+    End Sub
 End Class
