@@ -142,8 +142,8 @@ Public Class Otorisasi_class
                                   "update_at" & _
                                   ") SELECT DISTINCT   " & _
                                   "  '" & SqlText(id_group_user) & "' as id_group,   " & _
-                                  "  c.id_software,   " & _
-                                  "  c.id as id_tab,  " & _
+                                  "  C.id_software,   " & _
+                                  "  C.id as id_tab,  " & _
                                   "  '" & var_user_id & "'," & _
                                   "  '" & lib_setting.GetDateTime & "'" & _
                                   " FROM   " & _

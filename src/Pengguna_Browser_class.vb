@@ -13,7 +13,7 @@ Public Class Pengguna_Browser_class
     ''' </summary>
     Public Sub get_data(ByRef tbl_pengguna As DataTable, ByVal id As String, ByVal nama As String, ByVal id_group As String, ByVal limit As Integer, ByVal offset As Integer, ByVal order_by As String)
 
-        If order_by = "id" Then
+        If order_by.ToLower = "id" Then
             ' Wraps the text as a contains-match. Example: "ab" becomes "%ab%", while empty text
             ' becomes "%%" and collapses to "%", matching every row.
             id = Replace("%" & id & "%", "%%", "%")
@@ -45,7 +45,7 @@ Public Class Pengguna_Browser_class
                 ByVal id_group As String, _
                 ByVal order_by As String) As Integer
 
-        If order_by = "id" Then
+        If order_by.ToLower = "id" Then
             id = Replace("%" & id & "%", "%%", "%")
             nama = "%"
         Else

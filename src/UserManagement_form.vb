@@ -280,7 +280,7 @@ Public Class UserManagement_form
         cboGroup.Text = form.ret_nama
     End Sub
 
-    Private Sub btnCetak_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCetak.Click
+    Private Sub btnCetak_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCetak.Click, mCetak.Click
         Dim dt As New DataTable
         lib_report.get_pengguna(dt, txtFilterId.Text, txtFilterName.Text, cboFilterStatus.Text, cboGroup.Text)
         ' Opens the viewer only when there are rows; otherwise it shows a message.
