@@ -7,7 +7,7 @@ Public Class MataUang_Browser_class
     ''' other value searches by nama.
     ''' </summary>
     Public Sub get_data(ByRef tbl_currency As DataTable, ByVal id As String, ByVal nama As String, ByVal limit As Integer, ByVal offset As Integer, ByVal order_by As String)
-        If order_by = "id" Then
+        If order_by.ToLower = "id" Then
             id = Replace("%" & id & "%", "%%", "%")
             nama = "%"
         Else
@@ -37,7 +37,7 @@ Public Class MataUang_Browser_class
     ''' </summary>
     Public Function get_hitung_data(ByVal id As String, ByVal nama As String, ByVal order_by As String) As Integer
         Dim tblTemp As DataTable = New DataTable
-        If order_by = "id" Then
+        If order_by.ToLower = "id" Then
             id = Replace("%" & id & "%", "%%", "%")
             nama = "%"
         Else

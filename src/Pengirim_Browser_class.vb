@@ -25,7 +25,7 @@ Public Class Pengirim_Browser_class
         ' ----------------------------------------------------------------------------
         ' --- ambil data pengirim dari database sesuai parameter
         ' ----------------------------------------------------------------------------
-        If order_by = "id" Then
+        If order_by.ToLower = "id" Then
             id = Replace("%" & id & "%", "%%", "%")
             nama = "%"
         Else
@@ -56,7 +56,7 @@ Public Class Pengirim_Browser_class
         ' --- buat menghitung data hasil pencarian pengirim
         Dim tbl_hitung As New DataTable
 
-        If order_by = "id" Then
+        If order_by.ToLower = "id" Then
             id = Replace("%" & id & "%", "%%", "%")
             nama = "%"
         Else
