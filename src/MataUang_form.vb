@@ -136,10 +136,10 @@ Public Class MataUang_form
 #Region " FORM EVENTS "
 
     Private Sub MataUang_form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' The toolbar and the context menu are authorised under separate codes, so each can
-        ' differ.
+        ' The toolbar and the context menu are authorised under the same code, so both obey the
+        ' same rights.
         Call lib_otorisasi.get_otorisasi_command("EXP.02.002", btnBaru, btnUbah, btnHapus, btnCetak)
-        Call lib_otorisasi.get_otorisasi_command("SLV.02.002", mBaru, mUbah, mHapus, mCetak)
+        Call lib_otorisasi.get_otorisasi_command("EXP.02.002", mBaru, mUbah, mHapus, mCetak)
 
         cboFilterStatus.SelectedIndex = 0
         ReloadDataFromServer()
