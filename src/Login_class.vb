@@ -74,7 +74,7 @@ Public Class Login_class
     Public Sub get_login(ByRef tbl_user As DataTable, ByVal id As String, ByVal password As String)
         lib_data_remote.GetExecute("SELECT A.id, A.nama, A.id_group, B.nama AS nama_group " & _
                                    "FROM tb_sys_usr A LEFT JOIN tb_sys_usr_grp B ON A.id_group = B.id " & _
-                                   "WHERE A.id = @p0 AND A.password = @p1 AND A.active = 'Y'", {id, password}, ret_hasil, tbl_user)
+                                   "WHERE A.id = @p0 AND BINARY A.password = @p1 AND A.active = 'Y'", {id, password}, ret_hasil, tbl_user)
     End Sub
 
     ' The remembered login is one row of tb_sys_rem in the local store.
