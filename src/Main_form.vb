@@ -24,23 +24,27 @@ Public Class Main_form
     End Sub
 
     Private Sub mProfil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mProfil.Click
-        Dim f As New Profil_form
-        f.ShowDialog()
+        Using f As New Profil_form
+            f.ShowDialog()
+        End Using
     End Sub
 
     Private Sub mPengaturan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mPengaturan.Click
-        Dim f As New Pengaturan_form
-        f.ShowDialog()
+        Using f As New Pengaturan_form
+            f.ShowDialog()
+        End Using
     End Sub
 
     Private Sub mPrinter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mPrinter.Click
-        Dim f As New Printer_form
-        f.ShowDialog()
+        Using f As New Printer_form
+            f.ShowDialog()
+        End Using
     End Sub
 
     Private Sub mGantiPassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mGantiPassword.Click
-        Dim f As New GantiPassword_form
-        f.ShowDialog()
+        Using f As New GantiPassword_form
+            f.ShowDialog()
+        End Using
     End Sub
 
     Private Sub mEkspedisiData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mEkspedisiData.Click
@@ -64,7 +68,8 @@ Public Class Main_form
     End Sub
 
     Private Sub mKonfirmasiTagihan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mKonfirmasiTagihan.Click
-        Dim f As New KonfirmasiTagihan_form
-        f.ShowDialog()
+        Using f As New KonfirmasiTagihan_form
+            f.ShowDialog()
+        End Using
     End Sub
 End Class
