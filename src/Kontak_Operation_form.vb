@@ -103,16 +103,39 @@ Public Class Kontak_Operation_form
     End Sub
 
     Private Function IsError() As Boolean
+        Dim dt As New DataTable
+
         IsError = False
         ErrPro.Clear()
 
         If txtId.Text = "" Then
             ErrPro.SetError(txtId, "Kode tidak boleh kosong.")
             IsError = True
+        Else
+            lib_kontak.get_data(dt, txtId.Text, "", "All")
+            If int_operation = "Simpan" And dt.Rows.Count > 0 Then
+                ErrPro.SetError(txtId, "Kode sudah terdaftar.")
+                IsError = True
+            End If
+            If int_operation <> "Simpan" And dt.Rows.Count <= 0 Then
+                ErrPro.SetError(txtId, "Kode tidak terdaftar.")
+                IsError = True
+            End If
         End If
 
         If txtNama.Text = "" Then
             ErrPro.SetError(txtNama, "Nama tidak boleh kosong.")
+            IsError = True
+        ElseIf int_operation = "Simpan" Then
+            lib_kontak.get_data(dt, "", txtNama.Text, "All")
+            If dt.Rows.Count > 0 Then
+                ErrPro.SetError(txtNama, "Nama sudah terdaftar.")
+                IsError = True
+            End If
+        End If
+
+        If cboPengirim.Text = "" Then
+            ErrPro.SetError(cboPengirim, "Pengirim belum dipilih.")
             IsError = True
         End If
     End Function
