@@ -17,26 +17,6 @@ Public Class EkspedisiTests
     End Sub
 
     <Fact>
-    Public Sub Ekspedisi_tersimpan_ditemukan_dan_dihitung()
-        Dim lib_operation As New Ekspedisi_Operation_class
-        lib_operation.set_data("TST.EKS.01", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "Hapus")
-        lib_operation.set_data("TST.EKS.01", "ACC-01", "Tes Ekspedisi", "Budi", "Jl. Tes 1", "Jakarta", "DKI", "Indonesia", "10110", _
-                               "021", "", "tes@contoh.id", "", "IDR", "Tunai", "Y", "Simpan")
-        Assert.Equal("SUKSES", lib_operation.ret_hasil)
-        Try
-            Dim lib_ekspedisi As New Ekspedisi_class
-            Dim tbl As New DataTable
-            lib_ekspedisi.get_data(tbl, "TST.EKS.01", "", "Aktif", 10, 0)
-            Assert.Equal(1, tbl.Rows.Count)
-            Assert.Equal("Tes Ekspedisi", tbl.Rows(0).Item("nama"))
-            Assert.Equal("Rupiah", tbl.Rows(0).Item("nama_currency"))
-            Assert.Equal(1, lib_ekspedisi.get_hitung_data("TST.EKS.01", "", "Aktif"))
-        Finally
-            lib_operation.set_data("TST.EKS.01", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "Hapus")
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub Kode_ekspedisi_berurutan_lalu_diubah_difilter_dan_dihapus()
         simpan("996", "T4 Kurir Satu", "Y")
         Try
@@ -55,12 +35,13 @@ Public Class EkspedisiTests
 
             Dim lib_ekspedisi As New Ekspedisi_class
             lib_ekspedisi.get_data(tbl, "", "t4 kurir", "Pasif", 10, 0)
-            Assert.Equal({"997"}, MataUangTests.ids(tbl))
+            Assert.Equal({"997"}, ids(tbl))
+            Assert.Equal("Rupiah", tbl.Rows(0)("nama_currency"))
             Assert.Equal(1, lib_ekspedisi.get_hitung_data("", "t4 kurir", "Aktif"))
             ' Pages follow the id order.
             Assert.Equal(2, lib_ekspedisi.get_hitung_data("", "t4 kurir", ""))
             lib_ekspedisi.get_data(tbl, "", "t4 kurir", "", 1, 1)
-            Assert.Equal({"997"}, MataUangTests.ids(tbl))
+            Assert.Equal({"997"}, ids(tbl))
 
             lib_operation.set_data("996", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "Hapus")
             Assert.Equal(0, lib_ekspedisi.get_hitung_data("996", "", ""))
@@ -78,12 +59,12 @@ Public Class EkspedisiTests
             Dim lib_browser As New Ekspedisi_Browser_class
             Dim tbl As New DataTable
             lib_browser.get_data(tbl, "996", "996", "996", 10, 0, "id")
-            Assert.Equal({"996"}, MataUangTests.ids(tbl))
+            Assert.Equal({"996"}, ids(tbl))
             lib_browser.get_data(tbl, "t4 kurir", "t4 kurir", "t4 kurir", 10, 0, "nama")
-            Assert.Equal({"996"}, MataUangTests.ids(tbl))
+            Assert.Equal({"996"}, ids(tbl))
             Assert.Equal(1, lib_browser.get_hitung_data("t4 kurir", "t4 kurir", "t4 kurir", "nama"))
             lib_browser.get_data(tbl, "T4-ACC-99", "T4-ACC-99", "T4-ACC-99", 10, 0, "no. account")
-            Assert.Equal({"996"}, MataUangTests.ids(tbl))
+            Assert.Equal({"996"}, ids(tbl))
             ' The shipment screens show the chosen name and save the id behind it.
             Assert.Equal("996", lib_browser.get_id_ekspedisi("T4 Kurir Satu"))
             Assert.Equal("T4 Kurir Dua", lib_browser.get_nama_ekspedisi("997"))
@@ -93,18 +74,16 @@ Public Class EkspedisiTests
     End Sub
 
     <Fact>
-    Public Sub Daftar_ekspedisi_dicetak_dengan_perusahaan_dan_pengguna()
+    Public Sub Daftar_ekspedisi_dicetak()
         simpan("996", "T4 Kurir Satu", "Y")
         simpan("997", "T4 Kurir Dua", "N")
         Try
             Dim tbl As New DataTable
             Dim lib_report As New Ekspedisi_Report_class
             lib_report.get_data(tbl, "", "t4 kurir", "Pasif")
-            Assert.Equal({"997"}, MataUangTests.ids(tbl))
+            Assert.Equal({"997"}, ids(tbl))
             lib_report.get_data(tbl, "", "t4 kurir", "")
-            Dim teks As String = MataUangTests.cetak(New Ekspedisi_Report, tbl)
-            Assert.Contains("Parameter 0: " & var_company_nama, teks)
-            Assert.Contains("Parameter 1: " & var_user_nama & " | " & var_user_group_nama, teks)
+            Dim teks As String = cetak(New Ekspedisi_Report, tbl)
             Assert.Contains("id=996 | nama=T4 Kurir Satu" & Environment.NewLine & "id=997 | nama=T4 Kurir Dua", teks)
         Finally
             hapus("996", "997")

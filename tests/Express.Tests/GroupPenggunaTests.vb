@@ -13,19 +13,20 @@ Public Class GroupPenggunaTests
         Next
     End Sub
 
-    ' As Otorisasi_form saves: both clears, a row per module with something ticked ({id, cmd_1..cmd_4}),
-    ' then the tab rows; ret_hasil is checked after each step.
-    Private Sub Simpan_otorisasi(ByVal id_group As String, ByVal ParamArray modules As String()())
-        lib_otorisasi.clear_otorisasi_module(id_group)
-        Assert.Equal("SUKSES", lib_otorisasi.ret_hasil)
-        lib_otorisasi.clear_otorisasi_tab(id_group)
-        Assert.Equal("SUKSES", lib_otorisasi.ret_hasil)
-        For Each m As String() In modules
-            lib_otorisasi.set_otorisasi_module(id_group, m(0), m(1), m(2), m(3), m(4), "N", "N", "N", "N", "N", "N")
-            Assert.Equal("SUKSES", lib_otorisasi.ret_hasil)
-        Next
-        lib_otorisasi.set_otorisasi_tab(id_group)
-        Assert.Equal("SUKSES", lib_otorisasi.ret_hasil)
+    ' Opens Otorisasi_form for the group (by its name) as GroupPengguna_form does, sets the first four
+    ' commands of the given modules ({id, cmd_1..cmd_4}, "Y" ticked) over what it loaded, and saves.
+    Private Sub Simpan_otorisasi(ByVal nama_group As String, ByVal ParamArray modules As String()())
+        Using f As New Otorisasi_form
+            f.int_GroupUser_nama = nama_group
+            f.Show()
+            For Each m As String() In modules
+                Dim baris As DataGridViewRow = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(1).Value = m(0))
+                For k As Integer = 1 To 4
+                    baris.Cells(k + 2).Value = lib_reform.SetYNToBoolean(m(k))
+                Next
+            Next
+            f.btnSimpan.PerformClick()
+        End Using
     End Sub
 
     Private Shared Function Kolom(ByVal tbl As DataTable, ByVal nama As String) As String()
@@ -89,7 +90,7 @@ Public Class GroupPenggunaTests
         lib_operation.set_data("T7B1", "T7 TES HAK", "Y", "Simpan")
         lib_pengguna.set_data("t7b1", "T7 TES HAK", "rahasia", "T7B1", "Y", "Simpan")
         Try
-            Simpan_otorisasi("T7B1", {"EXP.01.008", "Y", "N", "N", "Y"}, {"EXP.02.001", "Y", "Y", "N", "N"})
+            Simpan_otorisasi("T7 TES HAK", {"EXP.01.008", "Y", "N", "N", "Y"}, {"EXP.02.001", "Y", "Y", "N", "N"})
             Dim tbl As New DataTable
             lib_otorisasi.get_otorisasi_command(tbl, "T7B1")
             Assert.Equal({"EXP.01.008", "EXP.02.001"}, Kolom(tbl, "id_module"))
@@ -98,7 +99,8 @@ Public Class GroupPenggunaTests
             lib_main.get_otorisasi_tab("EXP.02", ekspedisi)
             Assert.True(sistem.Available And ekspedisi.Available)
 
-            Simpan_otorisasi("T7B1", {"EXP.02.002", "N", "N", "Y", "Y"})
+            ' The form loads the ticks saved above; untick them all and grant another module.
+            Simpan_otorisasi("T7 TES HAK", {"EXP.01.008", "N", "N", "N", "N"}, {"EXP.02.001", "N", "N", "N", "N"}, {"EXP.02.002", "N", "N", "Y", "Y"})
             lib_main.get_otorisasi_tab("EXP.01", sistem)
             lib_main.get_otorisasi_tab("EXP.02", ekspedisi)
             Assert.False(sistem.Available)
@@ -122,8 +124,8 @@ Public Class GroupPenggunaTests
         lib_operation.set_data("T7C1", "T7 TES CETAK A", "Y", "Simpan")
         lib_operation.set_data("T7C2", "T7 TES CETAK B", "N", "Simpan")
         Try
-            Simpan_otorisasi("T7C1", {"EXP.01.007", "Y", "N", "N", "N"})
-            Simpan_otorisasi("T7C2", {"EXP.02.002", "Y", "N", "N", "N"}, {"EXP.02.001", "N", "Y", "N", "N"})
+            Simpan_otorisasi("T7 TES CETAK A", {"EXP.01.007", "Y", "N", "N", "N"})
+            Simpan_otorisasi("T7 TES CETAK B", {"EXP.02.002", "Y", "N", "N", "N"}, {"EXP.02.001", "N", "Y", "N", "N"})
             Dim lib_dialog As New GroupPengguna_Dialog_class
             Dim tbl As New DataTable
             lib_dialog.get_group_pengguna(tbl, "T7C", "", "Aktif")

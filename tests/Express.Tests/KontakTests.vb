@@ -41,20 +41,20 @@ Public Class KontakTests
             Dim lib_kontak As New Kontak_class
             ' "Seluruh" matches every sender and area; rows come by area, then id.
             lib_kontak.get_data(tbl, "T5.R", "", "", "Aktif", "Seluruh", "Seluruh", 10, 0)
-            Assert.Equal({"T5.R1", "T5.R2"}, PengirimTests.ids(tbl))
+            Assert.Equal({"T5.R1", "T5.R2"}, ids(tbl))
             Assert.Equal(2, lib_kontak.get_hitung_data("T5.R", "", "", "Aktif", "Seluruh", "Seluruh"))
             lib_kontak.get_data(tbl, "T5.R", "dua", "", "Aktif", "Seluruh", "Seluruh", 10, 0)
-            Assert.Equal({"T5.R2"}, PengirimTests.ids(tbl))
+            Assert.Equal({"T5.R2"}, ids(tbl))
             lib_kontak.get_data(tbl, "T5.R", "", "ani", "Aktif", "Seluruh", "Seluruh", 10, 0)
-            Assert.Equal({"T5.R1"}, PengirimTests.ids(tbl))
+            Assert.Equal({"T5.R1"}, ids(tbl))
             lib_kontak.get_data(tbl, "T5.R", "", "", "Aktif", "T5-Uji Pengirim Dua", "Seluruh", 10, 0)
-            Assert.Equal({"T5.R2"}, PengirimTests.ids(tbl))
+            Assert.Equal({"T5.R2"}, ids(tbl))
             Assert.Equal(1, lib_kontak.get_hitung_data("T5.R", "", "", "Aktif", "Seluruh", "Domestik"))
 
             lib_operation.set_data("T5.R2", "SIN", "T5-Uji Penerima Dua", "Bob", "1 Orchard Rd", "", "", "Singapore", "", "", "", "", "", "T5.S1", "Internasional", "N", "Ubah")
             Assert.Equal("SUKSES", lib_operation.ret_hasil)
             lib_kontak.get_data(tbl, "T5.R", "", "", "Pasif", "T5-Uji Pengirim Satu", "Seluruh", 10, 0)
-            Assert.Equal({"T5.R2"}, PengirimTests.ids(tbl))
+            Assert.Equal({"T5.R2"}, ids(tbl))
 
             hapus("T5.R1")
             Assert.Equal(0, lib_kontak.get_hitung_data("T5.R1", "", "", "", "Seluruh", "Seluruh"))
@@ -71,10 +71,10 @@ Public Class KontakTests
             Dim lib_browser As New Kontak_Browser_class
             Dim tbl As New DataTable
             lib_browser.get_data(tbl, "T5.R", "T5.R", "T5.R", "T5.R", "T5.R", "Domestik", "", 10, 0, "Id")
-            Assert.Equal({"T5.R1"}, PengirimTests.ids(tbl))
+            Assert.Equal({"T5.R1"}, ids(tbl))
             Assert.Equal(2, lib_browser.get_hitung_data("T5.R", "T5.R", "T5.R", "T5.R", "T5.R", "", "", "Id"))
             lib_browser.get_data(tbl, "uji penerima dua", "uji penerima dua", "uji penerima dua", "uji penerima dua", "uji penerima dua", "", "", 10, 0, "Nama")
-            Assert.Equal({"T5.R2"}, PengirimTests.ids(tbl))
+            Assert.Equal({"T5.R2"}, ids(tbl))
             ' Inactive recipients are not offered.
             lib_operation.set_data("T5.R2", "SIN", "T5-Uji Penerima Dua", "Bob", "", "", "", "", "", "", "", "", "", "T5.S2", "Internasional", "N", "Ubah")
             Assert.Equal(0, lib_browser.get_hitung_data("uji penerima dua", "uji penerima dua", "", "", "", "", "", "Nama"))
@@ -96,13 +96,11 @@ Public Class KontakTests
     <Fact>
     Public Sub Daftar_dan_label_kontak_tercetak()
         siapkan()
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "T5-print-" & Guid.NewGuid().ToString("N"))
-        Environment.SetEnvironmentVariable("EXPRESS_PRINT_DIR", folder)
         Try
             Dim tbl As New DataTable
             Dim lib_report As New Kontak_Report_class
             lib_report.get_data(tbl, "T5.R", "", "", "Aktif", "Seluruh", "Internasional")
-            Assert.Equal({"T5.R2"}, PengirimTests.ids(tbl))
+            Assert.Equal({"T5.R2"}, ids(tbl))
             Assert.Equal("T5-Uji Pengirim Dua", tbl.Rows(0)("pengirim"))
 
             ' The label takes one exact id, not a part of one.
@@ -110,17 +108,11 @@ Public Class KontakTests
             lib_label.get_data(tbl, "T5.R")
             Assert.Equal(0, tbl.Rows.Count)
             lib_label.get_data(tbl, "T5.R1")
-            Dim rpt As New KontakLabel_Report
-            rpt.SetDataSource(tbl)
-            rpt.SetParameterValue(0, var_company_nama)
-            rpt.PrintToPrinter(1, False, 0, 0)
-            Dim teks As String = IO.File.ReadAllText(IO.Directory.GetFiles(folder).Single())
+            Dim teks As String = cetak(New KontakLabel_Report, tbl)
             Assert.Contains("KontakLabel_Report", teks)
             Assert.Contains("nama=T5-Uji Penerima Satu", teks)
             Assert.Contains("alamat=Jl. Lima 5", teks)
         Finally
-            Environment.SetEnvironmentVariable("EXPRESS_PRINT_DIR", Nothing)
-            If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
             bersihkan()
         End Try
     End Sub

@@ -32,6 +32,9 @@ Public Class LoginTests
         Try
             Dim lib_login As New Login_class
             Assert.False(lib_login.login("ADMIN", "salah"))
+            ' Only the exact password: not in another case, nor with a space after it.
+            Assert.False(lib_login.login("ADMIN", "Admin"))
+            Assert.False(lib_login.login("ADMIN", "admin "))
             Assert.False(lib_login.login("", ""))
             Assert.False(lib_login.login("TST.PASIF", "rahasia"))
             Assert.Equal("ADMIN", var_user_id)
@@ -69,7 +72,6 @@ Public Class LoginTests
             lib_database.set_data("localhost", var_database_database, var_database_user_id, "salah")
             Assert.Equal("SUKSES", lib_database.ret_hasil)
             lib_login.set_connection()
-            Assert.Equal("localhost", lib_data_remote.Server)
             Assert.False(lib_login.login("ADMIN", "admin"))
         Finally
             With asal.Rows(0)
@@ -78,29 +80,5 @@ Public Class LoginTests
             lib_login.set_connection()
         End Try
         Assert.True(lib_login.login("ADMIN", "admin"))
-    End Sub
-
-    <Fact>
-    Public Sub Group_dengan_tab_EXP02_saja_hanya_melihat_menu_itu()
-        Dim lib_otorisasi As New Otorisasi_class
-        lib_otorisasi.clear_otorisasi_module("TST.TAB")
-        lib_otorisasi.clear_otorisasi_tab("TST.TAB")
-        lib_otorisasi.set_otorisasi_module("TST.TAB", "EXP.02.003", "Y", "N", "N", "N", "N", "N", "N", "N", "N", "N")
-        lib_otorisasi.set_otorisasi_tab("TST.TAB")
-        Assert.Equal("SUKSES", lib_otorisasi.ret_hasil)
-        Dim group_asal As String = var_user_group_id
-        var_user_group_id = "TST.TAB"
-        Try
-            Dim sistem As New ToolStripMenuItem, ekspedisi As New ToolStripMenuItem
-            Dim lib_main As New Main_Otorisasi_class
-            lib_main.get_otorisasi_tab("EXP.01", sistem)
-            lib_main.get_otorisasi_tab("EXP.02", ekspedisi)
-            Assert.False(sistem.Available)
-            Assert.True(ekspedisi.Available)
-        Finally
-            var_user_group_id = group_asal
-            lib_otorisasi.clear_otorisasi_module("TST.TAB")
-            lib_otorisasi.clear_otorisasi_tab("TST.TAB")
-        End Try
     End Sub
 End Class

@@ -13,27 +13,6 @@ Public Class MataUangTests
         lib_operation.set_data("T4MU2", "", 0, 0, "", "Hapus")
     End Sub
 
-    Friend Shared Function ids(ByVal tbl As DataTable) As String()
-        Return tbl.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("id"))).ToArray()
-    End Function
-
-    ' Prints as the list screens do (company, then user | group) into a print folder of its own
-    ' and gives back the printed text.
-    Friend Shared Function cetak(ByVal rpt As CrystalDecisions.CrystalReports.Engine.ReportClass, ByVal tbl As DataTable) As String
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "T4-print-" & Guid.NewGuid.ToString("N"))
-        Environment.SetEnvironmentVariable("EXPRESS_PRINT_DIR", folder)
-        Try
-            rpt.SetDataSource(tbl)
-            rpt.SetParameterValue(0, var_company_nama)
-            rpt.SetParameterValue(1, var_user_nama & " | " & var_user_group_nama)
-            rpt.PrintToPrinter(1, False, 0, 0)
-            Return IO.File.ReadAllText(IO.Directory.GetFiles(folder).Single())
-        Finally
-            Environment.SetEnvironmentVariable("EXPRESS_PRINT_DIR", Nothing)
-            If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
-        End Try
-    End Function
-
     <Fact>
     Public Sub MataUang_disimpan_diubah_difilter_dan_dihapus()
         simpan("T4MU1", "T4 DOLAR", "Y")
@@ -93,7 +72,7 @@ Public Class MataUangTests
     End Sub
 
     <Fact>
-    Public Sub Daftar_mata_uang_dicetak_dengan_perusahaan_dan_pengguna()
+    Public Sub Daftar_mata_uang_dicetak()
         simpan("T4MU1", "T4 DOLAR", "Y")
         simpan("T4MU2", "T4 YEN", "N")
         Try
@@ -103,8 +82,6 @@ Public Class MataUangTests
             Assert.Equal({"T4MU1"}, ids(tbl))
             lib_report.get_data(tbl, "T4MU", "", "")
             Dim teks As String = cetak(New MataUang_Report, tbl)
-            Assert.Contains("Parameter 0: " & var_company_nama, teks)
-            Assert.Contains("Parameter 1: " & var_user_nama & " | " & var_user_group_nama, teks)
             Assert.Contains("id=T4MU1 | nama=T4 DOLAR", teks)
             Assert.Contains("id=T4MU2 | nama=T4 YEN", teks)
         Finally

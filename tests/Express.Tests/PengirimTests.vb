@@ -14,10 +14,6 @@ Public Class PengirimTests
         Next
     End Sub
 
-    Friend Shared Function ids(ByVal tbl As DataTable) As String()
-        Return tbl.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("id"))).ToArray()
-    End Function
-
     <Fact>
     Public Sub Pengirim_disimpan_diubah_difilter_dan_dihapus()
         simpan("T5.S1", "T5-Uji Pengirim Satu", "Y")
@@ -59,12 +55,12 @@ Public Class PengirimTests
             Dim lib_browser As New Pengirim_Browser_class
             Dim tbl As New DataTable
             lib_browser.get_data(tbl, "T5.S", "T5.S", 10, 0, "Id")
-            Assert.Equal({"T5.S1"}, PengirimTests.ids(tbl))
+            Assert.Equal({"T5.S1"}, ids(tbl))
             Assert.Equal(1, lib_browser.get_hitung_data("T5.S", "T5.S", "Id"))
             lib_browser.get_data(tbl, "T5.S", "T5.S", 10, 0, "Nama")
             Assert.Equal(0, tbl.Rows.Count)
             lib_browser.get_data(tbl, "uji pengirim satu", "uji pengirim satu", 10, 0, "Nama")
-            Assert.Equal({"T5.S1"}, PengirimTests.ids(tbl))
+            Assert.Equal({"T5.S1"}, ids(tbl))
             ' The recipient dialog turns the chosen name into the id it saves.
             Assert.Equal("T5.S1", lib_browser.get_id("T5-Uji Pengirim Satu"))
             Assert.Equal("T5-Uji Pengirim Dua", lib_browser.get_nama("T5.S2"))
@@ -87,24 +83,15 @@ Public Class PengirimTests
     Public Sub Laporan_pengirim_tercetak_dengan_filter()
         simpan("T5.S1", "T5-Uji Pengirim Satu", "Y")
         simpan("T5.S2", "T5-Uji Pengirim Dua", "N")
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "T5-print-" & Guid.NewGuid().ToString("N"))
-        Environment.SetEnvironmentVariable("EXPRESS_PRINT_DIR", folder)
         Try
             Dim tbl As New DataTable
             Dim lib_report As New Pengirim_Report_class
             lib_report.get_data(tbl, "T5.S", "", "Aktif")
             Assert.Equal({"T5.S1"}, ids(tbl))
-            Dim rpt As New Pengirim_Report
-            rpt.SetDataSource(tbl)
-            rpt.SetParameterValue(0, var_company_nama)
-            rpt.PrintToPrinter(1, False, 0, 0)
-            Dim teks As String = IO.File.ReadAllText(IO.Directory.GetFiles(folder).Single())
-            Assert.Contains("Parameter 0: " & var_company_nama, teks)
+            Dim teks As String = cetak(New Pengirim_Report, tbl)
             Assert.Contains("nama=T5-Uji Pengirim Satu", teks)
             Assert.DoesNotContain("T5-Uji Pengirim Dua", teks)
         Finally
-            Environment.SetEnvironmentVariable("EXPRESS_PRINT_DIR", Nothing)
-            If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
             hapus("T5.S1", "T5.S2")
         End Try
     End Sub

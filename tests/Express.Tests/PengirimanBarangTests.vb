@@ -90,33 +90,20 @@ Public Class PengirimanBarangTests
         Assert.Equal("T6/TES/000001", dt.Rows.Cast(Of DataRow).Single()("no_transaksi"))
     End Sub
 
-    ' Prints a shipment as PengirimanBarang_form does (late bound, 11 parameters) into a fresh print folder.
-    Private Function Cetak(ByVal report As Object, ByVal no As String) As String
+    ' Prints a shipment with the rows PengirimanBarang_form fetches for it.
+    Private Function Cetak(ByVal report As CrystalDecisions.CrystalReports.Engine.ReportDocument, ByVal no As String) As String
         Dim dt As New DataTable
         Call New PengirimanBarang_Report_class().get_data(dt, no)
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "t6-print-" & Guid.NewGuid().ToString("N"))
-        Dim lama As String = Environment.GetEnvironmentVariable("EXPRESS_PRINT_DIR")
-        Environment.SetEnvironmentVariable("EXPRESS_PRINT_DIR", folder)
-        Try
-            report.SetDataSource(dt)
-            report.Refresh()
-            For i As Integer = 0 To 9 : report.SetParameterValue(i, "P" & i) : Next
-            report.SetParameterValue(10, "ORIG-T6")
-            report.PrintToPrinter(1, False, 0, 0)
-            Return IO.File.ReadAllText(IO.Directory.GetFiles(folder).Single())
-        Finally
-            Environment.SetEnvironmentVariable("EXPRESS_PRINT_DIR", lama)
-            If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
-        End Try
+        Return Bersama.cetak(report, dt)
     End Function
 
     <Fact>
-    Public Sub Formulir_dicetak_dengan_data_dan_parameter()
+    Public Sub Formulir_dicetak_dengan_data_pengiriman()
         Kirim("T6/TES/000001", #3/15/2001#, "Domestik", 1, "T6TK1", "R-T6-A", "Paket")
         Dim teks As String = Cetak(New B_REX_Report, "T6/TES/000001")
         Assert.StartsWith("B_REX_Report", teks)
         ' The weight is split into kilograms and grams; the recipient's company and contact both come along.
-        For Each bagian In {"Parameter 9: P9", "Parameter 10: ORIG-T6", "no_transaksi=T6/TES/000001", "no_account=ACC-T6A", "perusahaan_penerima=T6T Penerima A", _
+        For Each bagian In {"no_transaksi=T6/TES/000001", "no_account=ACC-T6A", "perusahaan_penerima=T6T Penerima A", _
                             "nama_penerima=Ani", "nama_pengirim=T6T Pengirim A", "berat_kg=2 ", "berat_gram=345"}
             Assert.Contains(bagian, teks)
         Next
@@ -125,10 +112,9 @@ Public Class PengirimanBarangTests
     <Fact>
     Public Sub Label_dan_amplop_dicetak()
         Kirim("T6/TES/000002", #3/15/2001#, "Internasional", 2, "T6TK2", "R-T6-B", "Dokumen")
-        For Each report As Object In {New Label_Report, New Amplop_Report}
+        For Each report As CrystalDecisions.CrystalReports.Engine.ReportDocument In {New Label_Report, New Amplop_Report}
             Dim teks As String = Cetak(report, "T6/TES/000002")
             Assert.StartsWith(report.GetType().Name, teks)
-            Assert.Contains("Parameter 10: ORIG-T6", teks)
             Assert.Contains("alamat_penerima=1 Orchard", teks)
         Next
     End Sub

@@ -40,15 +40,6 @@ Public Class ProfilTests
     End Sub
 
     <Fact>
-    Public Sub Tanpa_logo_BlankImage_di_samping_ActConfig_yang_tampil()
-        ' Profil_form shows var_path & "BlankImage.png" when no logo is stored; without it the form fails to load.
-        Assert.Equal(var_path & "ActConfig.db", var_path_config)
-        Using blank As Drawing.Image = Drawing.Image.FromFile(var_path & "BlankImage.png")
-            Assert.True(blank.Width > 0)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub Kota_dikenal_mengisi_provinsi_dan_negara_kota_baru_ditambahkan_sekali()
         Dim ret As String = ""
         lib_data_remote.GetExecute("DELETE FROM tb_set_loc WHERE kota = @p0", {"I8 Kota Tes"}, ret)

@@ -12,3 +12,24 @@ End Class
 Public Class Database_collection
     Implements ICollectionFixture(Of Sesi)
 End Class
+
+' What the tests share: the ids of a list, and a report printed with its data into a print folder of
+' its own, given back as the printed text.
+Friend Module Bersama
+    Friend Function ids(ByVal tbl As DataTable) As String()
+        Return tbl.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("id"))).ToArray()
+    End Function
+
+    Friend Function cetak(ByVal rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument, ByVal tbl As DataTable) As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "express-print-" & Guid.NewGuid.ToString("N"))
+        Environment.SetEnvironmentVariable("EXPRESS_PRINT_DIR", folder)
+        Try
+            rpt.SetDataSource(tbl)
+            rpt.PrintToPrinter(1, False, 0, 0)
+            Return IO.File.ReadAllText(IO.Directory.GetFiles(folder).Single())
+        Finally
+            Environment.SetEnvironmentVariable("EXPRESS_PRINT_DIR", Nothing)
+            If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
+        End Try
+    End Function
+End Module
