@@ -1,5 +1,5 @@
 ' Plain stand-in for the report engine (not rebuilt; no .rpt layout exists): a report renders as
-' plain text of its name, paper, parameters and data rows. The viewer shows that text and
+' plain text of its name, printer, paper, parameters and data rows. The viewer shows that text and
 ' PrintToPrinter writes it to a file in the print folder: EXPRESS_PRINT_DIR, else the temp folder.
 Imports System.ComponentModel
 Imports System.Text
@@ -44,6 +44,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
     End Class
 
     Public Class PrintOptions
+        Public Property PrinterName As String = ""
         Public Property PaperOrientation As PaperOrientation
         Public Property PaperSize As PaperSize
     End Class
@@ -65,6 +66,12 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Public Sub Refresh()
         End Sub
 
+        ' Releases the data and parameters; the report is not used again after this.
+        Public Sub Close()
+            data = Nothing
+            parameters.Clear()
+        End Sub
+
         Public Sub SetParameterValue(ByVal index As Integer, ByVal value As Object)
             parameters(index) = value
         End Sub
@@ -72,6 +79,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Friend Function Render() As String
             Dim text As New StringBuilder()
             text.AppendLine(Me.GetType().Name)
+            text.AppendLine("Printer: " & PrintOptions.PrinterName)
             text.AppendLine("Paper: " & CInt(PrintOptions.PaperSize) & " " & PrintOptions.PaperOrientation.ToString())
             Dim last As Integer = If(parameters.Count = 0, -1, parameters.Keys.Max())
             For i As Integer = 0 To last
