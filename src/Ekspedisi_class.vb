@@ -49,13 +49,14 @@ Public Class Ekspedisi_class
         nama = Replace("%" & nama & "%", "%%", "%")
         aktif = Replace(Replace(aktif, "Aktif", "Y"), "Pasif", "N") & "%"
         lib_data_remote.GetExecute("SELECT " &
-                                   "   COUNT(id) AS total_data " &
+                                   "   COUNT(A.id) AS total_data " &
                                    "FROM " &
-                                   "   db_express.tb_exp_mst_eks " &
+                                   "   db_express.tb_exp_mst_eks A INNER JOIN " &
+                                   "   db_cures.tb_set_cur B ON A.id_currency = B.id " &
                                    "WHERE " &
-                                   "   id LIKE '" & escape_sql(id) & "' AND " &
-                                   "   nama LIKE '" & escape_sql(nama) & "' AND " &
-                                   "   active LIKE '" & escape_sql(aktif) & "'", ret_hasil, tbl_hitung)
+                                   "   A.id LIKE '" & escape_sql(id) & "' AND " &
+                                   "   A.nama LIKE '" & escape_sql(nama) & "' AND " &
+                                   "   A.active LIKE '" & escape_sql(aktif) & "'", ret_hasil, tbl_hitung)
         ' COUNT returns one row even with no matches, giving 0.
         Return CInt(tbl_hitung.Rows(0)("total_data"))
     End Function
