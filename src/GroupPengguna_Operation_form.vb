@@ -83,6 +83,7 @@ Public Class GroupPengguna_Operation_form
             txtId.BackColor = Color.Gainsboro
             Dim tbl_data As New DataTable
             lib_grouppengguna.get_data(tbl_data, txtId.Text, "", "All")
+            KeepExact(tbl_data, "id", txtId.Text)
             ' With no match, the fields keep their designer defaults and the stamps stay "...".
             If tbl_data.Rows.Count > 0 Then
                 txtNama.Text = Trim(tbl_data.Rows(0).Item("nama"))
@@ -93,6 +94,12 @@ Public Class GroupPengguna_Operation_form
                                  " (" & lib_reform.SetDateTimeToSystem(tbl_data.Rows(0).Item("update_at")) & ")"
             End If
         End If
+    End Sub
+
+    Private Sub KeepExact(ByVal tbl As DataTable, ByVal column As String, ByVal value As String)
+        For i As Integer = tbl.Rows.Count - 1 To 0 Step -1
+            If Not String.Equals(RTrim(tbl.Rows(i).Item(column).ToString), RTrim(value), StringComparison.OrdinalIgnoreCase) Then tbl.Rows.RemoveAt(i)
+        Next
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
@@ -112,6 +119,7 @@ Public Class GroupPengguna_Operation_form
             IsError = True
         Else
             lib_grouppengguna.get_data(tbl_data, txtId.Text, "", "All")
+            KeepExact(tbl_data, "id", txtId.Text)
             'jika insert record lalu data yang diisikan sudah terdaftar
             If int_operation = "Simpan" Then
                 If tbl_data.Rows.Count > 0 Then
@@ -133,6 +141,7 @@ Public Class GroupPengguna_Operation_form
         Else
             If int_operation = "Simpan" Then
                 lib_grouppengguna.get_data(tbl_data, "", txtNama.Text, "All")
+                KeepExact(tbl_data, "nama", txtNama.Text)
                 If tbl_data.Rows.Count > 0 Then
                     ErrPro.SetError(txtNama, "Nama telah terdaftar.")
                     IsError = True

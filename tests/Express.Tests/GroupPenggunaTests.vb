@@ -77,6 +77,24 @@ Public Class GroupPenggunaTests
         End Try
     End Sub
 
+    ' The edit dialog loads the group of its own code, not one whose code holds it.
+    <Fact>
+    Public Sub Dialog_ubah_memuat_group_kodenya_sendiri()
+        Hapus("0T7D", "T7D")
+        lib_operation.set_data("0T7D", "T7 TES LUAR", "Y", "Simpan")
+        lib_operation.set_data("T7D", "T7 TES DALAM", "N", "Simpan")
+        Try
+            Using f As New GroupPengguna_Operation_form
+                f.int_operation = "Ubah"
+                f.txtId.Text = "T7D"
+                f.Show()
+                Assert.Equal({"T7 TES DALAM", "False"}, {f.txtNama.Text, CStr(f.chkAktivasi.Checked)})
+            End Using
+        Finally
+            Hapus("0T7D", "T7D")
+        End Try
+    End Sub
+
     ' A user of a new group logs in: the group's tabs show its menus; after the rights change the
     ' old module and its tab are gone and the new ones hold.
     <Fact>
