@@ -52,6 +52,7 @@ Public Class GroupPengguna_class
                                    "   nama LIKE '" & escape_sql(nama) & "' AND " & _
                                    "   active LIKE '" & escape_sql(aktif) & "'", ret_hasil, tbl)
         ' COUNT always returns one row, even when nothing matches.
+        If tbl.Rows.Count = 0 Then Return 0
         Return CInt(tbl.Rows(0)("total_data"))
     End Function
 End Class
