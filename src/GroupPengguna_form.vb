@@ -211,6 +211,8 @@ Public Class GroupPengguna_form
             .ShowDialog()
         End With
         ' The id typed in the dialog is selected only if that row lands on the current page.
+        Me.total_data = Me.lib_group_pengguna.get_hitung_data(txtFilterId.Text, txtFilterName.Text, Me.cboFilterStatus.Text)
+        Me.total_halaman = Math.Ceiling(Me.total_data / Me.limit)
         Me.Seleksi(f.txtId.Text)
     End Sub
 
@@ -337,8 +339,10 @@ Public Class GroupPengguna_form
                         MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
                     End If
                 Case Else
-                    ' Reads the current row directly, without the selection check AmbilKey gives.
-                    lib_report.get_otorisasi_group_pengguna(dt, Trim(Me.DataGridView1.Rows(Me.DataGridView1.CurrentCell.RowIndex).Cells(0).Value), "", "")
+                    ' Reads the current row through AmbilKey, which warns when no row is selected.
+                    Dim key As String = AmbilKey(0)
+                    If key = "" Then Exit Sub
+                    lib_report.get_otorisasi_group_pengguna(dt, key, "", "")
                     If dt.Rows.Count > 0 Then
                         Dim rpt As New GroupPengguna_Otorisasi_Report
                         rpt.SetDataSource(dt)
