@@ -4,9 +4,9 @@ Public Class KonfirmasiTagihan_class
     Public ret_hasil As String = ""
 
     Sub get_data(ByRef tbl_ekspedisi As DataTable, ByVal no_resi As String)
-        ' B supplies no columns but still drops shipments without a matching expedition row. LIKE
-        ' is used with only backslashes and quotes escaped, so % or _ in no_resi act as wildcards
-        ' and may match several rows.
+        ' B supplies no columns but still drops shipments without a matching expedition row. An
+        ' exact comparison is used with backslashes and quotes escaped, so no_resi matches only
+        ' rows with that exact receipt number.
         Dim sql As String = "SELECT " &
                 "    A.*, " &
                 "    C.nama as nama_pengirim, " &
@@ -21,7 +21,7 @@ Public Class KonfirmasiTagihan_class
                 "INNER JOIN " &
                 "    db_express.tb_exp_mst_des D ON A.id_penerima = D.id " &
                 "WHERE " &
-                "    A.no_resi LIKE '" & Replace(Replace(no_resi, "\", "\\"), "'", "''") & "'"
+                "    A.no_resi = '" & Replace(Replace(no_resi, "\", "\\"), "'", "''") & "'"
         ' Rows go into tbl_ekspedisi; none when nothing matches.
         lib_data_remote.GetExecute(sql, ret_hasil, tbl_ekspedisi)
     End Sub
