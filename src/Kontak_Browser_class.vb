@@ -70,6 +70,8 @@ Public Class Kontak_Browser_class
             "   B.nama LIKE '" + aman_sql(nama_pengirim) + "' AND " + _
             "   A.tipe_layanan LIKE '" + aman_sql(area) + "' AND " + _
             "   A.active = 'Y' " + _
+            "ORDER BY " + _
+            "   A.id " + _
             "LIMIT " & limit & " OFFSET " & offset & "", ret_hasil, tbl_tujuan)
         End With
     End Sub
