@@ -208,6 +208,9 @@ Public Class Kontak_form
                     End If
                 End If
                 Me.DataGridView1.Columns(e.ColumnIndex).DefaultCellStyle.BackColor = Color.White
+                myPen.Dispose()
+                myGridBrush.Dispose()
+                mybackgroundBrush.Dispose()
                 ' This suppresses the default painting, which would repeat the text and borders in
                 ' every cell.
                 e.Handled = True
@@ -293,6 +296,7 @@ Public Class Kontak_form
             .txtId.Text = Id
 
             .ShowDialog()
+            .Dispose()
         End With
         Seleksi(Id)
     End Sub
@@ -355,6 +359,8 @@ Public Class Kontak_form
             jendela.Text = "Print " & Me.Text
             jendela.CrystalReportViewer1.ReportSource = cr
             jendela.ShowDialog()
+            cr.Close()
+            cr.Dispose()
         Else
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
         End If
@@ -397,6 +403,8 @@ Public Class Kontak_form
             ' Prints one uncollated copy straight to the printer. A page range of 0, 0 prints all
             ' pages.
             cr.PrintToPrinter(1, False, 0, 0)
+            cr.Close()
+            cr.Dispose()
 
         Else
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
