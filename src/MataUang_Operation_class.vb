@@ -44,8 +44,8 @@ Public Class MataUang_Operation_class
                     "INSERT INTO db_cures.tb_set_cur VALUES (" & _
                         "'" & sql_escape(id) & "','" & _
                         sql_escape(nama) & "'," & _
-                        kurs_bank & "," & _
-                        kurs_pajak & ",'" & _
+                        kurs_bank.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & _
+                        kurs_pajak.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & _
                         sql_escape(active) & "','" & _
                         sql_escape(CStr(var_user_id)) & "','" & _
                         lib_setting.GetDateTime & "','" & _
@@ -58,8 +58,8 @@ Public Class MataUang_Operation_class
                 lib_data_remote.GetExecute( _
                     "UPDATE db_cures.tb_set_cur SET " & _
                     "   nama = '" & sql_escape(nama) & "'," & _
-                    "   kurs_bank = " & kurs_bank & "," & _
-                    "   kurs_pajak = " & kurs_pajak & "," & _
+                    "   kurs_bank = " & kurs_bank.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & _
+                    "   kurs_pajak = " & kurs_pajak.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & _
                     "   active = '" & sql_escape(active) & "'," & _
                     "   update_by = '" & sql_escape(CStr(var_user_id)) & "'," & _
                     "   update_at = '" & lib_setting.GetDateTime & "' " & _

@@ -22,7 +22,8 @@ Public Class MataUangTests
             Dim tbl As New DataTable
             lib_operation.get_data(tbl, "T4MU2", "", "All")
             Assert.Equal(1, tbl.Rows.Count)
-            lib_operation.set_data("T4MU2", "T4 YEN JEPANG", 110, 0, "N", "Ubah")
+            ' Comma decimals still save a fractional rate.
+            berkoma(Sub() lib_operation.set_data("T4MU2", "T4 YEN JEPANG", 110.25, 0, "N", "Ubah"))
             Assert.Equal("SUKSES", lib_operation.ret_hasil)
 
             Dim lib_currency As New MataUang_class
@@ -32,6 +33,7 @@ Public Class MataUangTests
             lib_currency.get_data(tbl, "", "t4 yen", "Pasif", 10, 0)
             Assert.Equal({"T4MU2"}, ids(tbl))
             Assert.Equal("T4 YEN JEPANG", tbl.Rows(0)("nama"))
+            Assert.Equal(110.25, CDbl(tbl.Rows(0)("kurs_bank")))
             ' An empty status matches both; the pages together hold each row once.
             Assert.Equal(2, lib_currency.get_hitung_data("T4MU", "", ""))
             Dim halaman As New List(Of String)

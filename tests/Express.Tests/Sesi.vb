@@ -20,6 +20,17 @@ Friend Module Bersama
         Return tbl.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("id"))).ToArray()
     End Function
 
+    ' Runs a step as on a machine with comma decimals (Indonesian settings).
+    Friend Sub berkoma(ByVal langkah As Action)
+        Dim budaya As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("id-ID")
+        Try
+            langkah()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = budaya
+        End Try
+    End Sub
+
     Friend Function cetak(ByVal rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument, ByVal tbl As DataTable) As String
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "express-print-" & Guid.NewGuid.ToString("N"))
         Environment.SetEnvironmentVariable("EXPRESS_PRINT_DIR", folder)
