@@ -42,6 +42,8 @@ Public Class Pengirim_Browser_class
                                    "   id LIKE '" & escape_sql(id) & "' AND " & _
                                    "   nama LIKE '" & escape_sql(nama) & "' AND " & _
                                    "   active = 'Y' " & _
+                                   "ORDER BY " & _
+                                   "   id " & _
                                    "LIMIT " & limit & " OFFSET " & offset & "", _
                                    ret_hasil, tbl_pengirim)
     End Sub
