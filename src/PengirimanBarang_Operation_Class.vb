@@ -57,8 +57,8 @@ Public Class PengirimanBarang_Operation_class
         Dim z As String = "000001"
 
         If tbl_data.Rows.Count > 0 Then
-            ' Once the last suffix reaches 99999, numbering starts again at 000001.
-            If CInt(tbl_data.Rows(0)(0)) >= 99999 Then
+            ' Once the last suffix reaches 999999, numbering starts again at 000001.
+            If CInt(tbl_data.Rows(0)(0)) >= 999999 Then
                 z = "000001"
             Else
                 ' A last suffix of 000123 gives 000124. A non-numeric suffix makes CInt throw.
@@ -80,7 +80,7 @@ Public Class PengirimanBarang_Operation_class
                 ' time.
                 lib_data_remote.GetExecute( _
                     "INSERT INTO db_express.tb_exp_trs_eks VALUES " + _
-                    "('EXP','" + EscapeSql(no_transaksi) + "','" + lib_reform.SetDateToSystem(tgl_transaksi) + "','" + EscapeSql(tipe_layanan) + "','" + EscapeSql(id_pengirim) + "','" + EscapeSql(id_penerima) + "','" + EscapeSql(id_ekspedisi) + "','" + EscapeSql(no_resi) + "','" + EscapeSql(cara_bayar) + "','" + EscapeSql(jenis_barang) + "','" + EscapeSql(detail_barang) + "'," + CStr(jumlah) + "," + CStr(berat_kg) + ",'" + EscapeSql(catatan) + "','Input','" + var_user_id + "','" + lib_setting.GetDateTime + "','" + var_user_id + "','" + lib_setting.GetDateTime + "')" _
+                    "('EXP','" + EscapeSql(no_transaksi) + "','" + lib_reform.SetDateToSystem(tgl_transaksi) + "','" + EscapeSql(tipe_layanan) + "','" + EscapeSql(id_pengirim) + "','" + EscapeSql(id_penerima) + "','" + EscapeSql(id_ekspedisi) + "','" + EscapeSql(no_resi) + "','" + EscapeSql(cara_bayar) + "','" + EscapeSql(jenis_barang) + "','" + EscapeSql(detail_barang) + "'," + CStr(jumlah) + "," + berat_kg.ToString(System.Globalization.CultureInfo.InvariantCulture) + ",'" + EscapeSql(catatan) + "','Input','" + var_user_id + "','" + lib_setting.GetDateTime + "','" + var_user_id + "','" + lib_setting.GetDateTime + "')" _
                 , ret_hasil)
 
             ' Keyed on no_transaksi. The number and tgl_transaksi are left unchanged.
@@ -96,7 +96,7 @@ Public Class PengirimanBarang_Operation_class
                     "   jenis_barang = '" + EscapeSql(jenis_barang) + "', " + _
                     "   detail_barang = '" + EscapeSql(detail_barang) + "', " + _
                     "   jumlah = " + CStr(jumlah) + ", " + _
-                    "   berat_kg = " + CStr(berat_kg) + ", " + _
+                    "   berat_kg = " + berat_kg.ToString(System.Globalization.CultureInfo.InvariantCulture) + ", " + _
                     "   catatan = '" + EscapeSql(catatan) + "', " + _
                     "   update_by = '" + var_user_id + "', " + _
                     "   update_at = '" + lib_setting.GetDateTime + "' " + _

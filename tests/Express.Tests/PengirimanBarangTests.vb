@@ -47,8 +47,8 @@ Public Class PengirimanBarangTests
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal({"15 Mar 01", "T6T Pengirim A", "T6T Penerima A", "Ani Baru", "Jl. A 2", "T6T Kurir A", "R-T6-A", "Kredit"}, _
                      {dt.Rows(0)("tgl_transaksi"), dt.Rows(0)("nama_pengirim"), dt.Rows(0)("nama_penerima"), dt.Rows(0)("kontak_penerima"), dt.Rows(0)("alamat"), dt.Rows(0)("nama_ekspedisi"), dt.Rows(0)("no_resi"), dt.Rows(0)("cara_bayar")})
-        ' "Ubah" changes everything but the number and the date.
-        lib_operation.set_data("T6/TES/000001", #1/1/2002#, "Internasional", "T6TS2", "T6TR2", "T6TK2", "R-T6-B", "Tunai", "Dokumen", "Map", 1, 0.5, "", "Ubah")
+        ' "Ubah" changes everything but the number and the date; comma decimals still save the weight.
+        berkoma(Sub() lib_operation.set_data("T6/TES/000001", #1/1/2002#, "Internasional", "T6TS2", "T6TR2", "T6TK2", "R-T6-B", "Tunai", "Dokumen", "Map", 1, 0.5, "", "Ubah"))
         lib_pengiriman.get_data(dt, #3/15/2001#, #3/15/2001#, "", "T6/TES/", "", "", "", "", "", 10, 0)
         Assert.Equal({"T6T Penerima B", "T6T Kurir B", "R-T6-B", "Dokumen", "1", "0.5"}, _
                      {dt.Rows(0)("nama_penerima"), dt.Rows(0)("nama_ekspedisi"), dt.Rows(0)("no_resi"), dt.Rows(0)("jenis_barang"), CStr(dt.Rows(0)("jumlah")), CStr(dt.Rows(0)("berat_kg"))})
@@ -68,8 +68,10 @@ Public Class PengirimanBarangTests
         ' Only this year's numbers count: a higher one of last year is passed over.
         Kirim("T6/LAMA/500000", hari.AddYears(-1), "Domestik", 1, "T6TK1", "R-T6-B", "Paket")
         Assert.Equal(berikut, lib_operation.get_code())
-        ' From 99999 on, the sequence starts again at 000001.
+        ' 099999 is followed by 100000; from 999999 on, the sequence starts again at 000001.
         Kirim("T6/TES/099999", hari, "Domestik", 1, "T6TK1", "R-T6-C", "Paket")
+        Assert.Equal(prefix & "100000", lib_operation.get_code())
+        Kirim("T6/TES/999999", hari, "Domestik", 1, "T6TK1", "R-T6-C", "Paket")
         Assert.Equal(prefix & "000001", lib_operation.get_code())
     End Sub
 
