@@ -745,7 +745,7 @@ Partial Class PengirimanBarang_form
         '
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         DataGridViewCellStyle5.Format = "N4"
-        DataGridViewCellStyle5.NullValue = "4"
+        DataGridViewCellStyle5.NullValue = "0.0000"
         Me.Column11.DefaultCellStyle = DataGridViewCellStyle5
         Me.Column11.HeaderText = "Berat (KG)"
         Me.Column11.Name = "Column11"
