@@ -203,6 +203,10 @@ Public Class PengirimanBarang_form
                     End If
                 End If
 
+                gridLinePen.Dispose()
+                gridBrush.Dispose()
+                backColorBrush.Dispose()
+
                 Me.DataGridView1.Columns(e.ColumnIndex).DefaultCellStyle.BackColor = Color.White
                 e.Handled = True
             End If
@@ -386,10 +390,13 @@ Public Class PengirimanBarang_form
             Call report.SetParameterValue(8, dt_pro.Rows(0)("e_mail"))
             Call report.SetParameterValue(9, dt_pro.Rows(0)("website"))
             Call report.SetParameterValue(10, dtset.Rows(0)("origin_code"))
+            report.PrintOptions.PrinterName = var_printer
             report.PrintOptions.PaperOrientation = PaperOrientation.Portrait
             report.PrintOptions.PaperSize = CType(PPS.RawKind, CrystalDecisions.Shared.PaperSize)
             ' One copy, not collated. Start and end page 0 print all pages.
             Call report.PrintToPrinter(1, False, 0, 0)
+            Call report.Close()
+            Call report.Dispose()
         Else
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
         End If
@@ -424,6 +431,7 @@ Public Class PengirimanBarang_form
         Call lib_report.get_data(dt, id_kirim)
         If dt.Rows.Count > 0 Then
             Dim report As New Label_Report
+            report.PrintOptions.PrinterName = var_printer
             Call report.SetDataSource(dt)
             Call report.Refresh()
 
@@ -454,6 +462,8 @@ Public Class PengirimanBarang_form
             report.PrintOptions.PaperOrientation = PaperOrientation.Portrait
             report.PrintOptions.PaperSize = PPS.RawKind
             Call report.PrintToPrinter(1, False, 0, 0)
+            Call report.Close()
+            Call report.Dispose()
         Else
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
         End If
@@ -488,6 +498,7 @@ Public Class PengirimanBarang_form
         Call lib_report.get_data(dt, id_kirim)
         If dt.Rows.Count > 0 Then
             Dim report As New Amplop_Report
+            report.PrintOptions.PrinterName = var_printer
             Call report.SetDataSource(dt)
             Call report.Refresh()
 
@@ -518,6 +529,8 @@ Public Class PengirimanBarang_form
             report.PrintOptions.PaperOrientation = PaperOrientation.Portrait
             report.PrintOptions.PaperSize = PPS.RawKind
             Call report.PrintToPrinter(1, False, 0, 0)
+            Call report.Close()
+            Call report.Dispose()
         Else
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
         End If
