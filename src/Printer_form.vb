@@ -29,7 +29,7 @@ Public Class Printer_form
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSimpan.Click
-        If cboPrinter.Text = "" And cboPaper.Text = "" Then
+        If cboPrinter.Text = "" OrElse cboPaper.Text = "" Then
             MsgBox("Choose printer and paper.", MsgBoxStyle.Critical, Text)
             Exit Sub
         Else
