@@ -30,7 +30,8 @@ Public Class Profil_class
                              & "  website = '" & SqlText(website) & "', " _
                              & "  npwp = '" & SqlText(npwp) & "', " _
                              & "  nppkp = '" & SqlText(nppkp) & "', " _
-                             & "  tgl_pkp = '" & lib_reform.SetDateToSystem(tgl_pkp) & "'", ret_hasil)
+                             & "  tgl_pkp = '" & lib_reform.SetDateToSystem(tgl_pkp) & "' " _
+                             & "WHERE id = '" & SqlText(id) & "'", ret_hasil)
     End Sub
 
     Public Sub set_logo(ByVal Id As String, ByVal ArrayImage As Byte())
