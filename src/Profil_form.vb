@@ -75,8 +75,10 @@ Public Class Profil_form
 
         If fDlg.ShowDialog() = DialogResult.OK Then
             vLokasiBaru = fDlg.FileName
-            ' Bitmap.FromFile keeps the file open while the image is in use.
-            picLogo.Image = Bitmap.FromFile(vLokasiBaru)
+            ' The file is read into memory so it is not kept open while the image is in use.
+            Dim oldImage As Image = picLogo.Image
+            picLogo.Image = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(vLokasiBaru)))
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 
