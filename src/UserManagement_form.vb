@@ -177,6 +177,10 @@ Public Class UserManagement_form
 
                 End If
 
+                gridLinePen.Dispose()
+                gridBrush.Dispose()
+                backColorBrush.Dispose()
+
                 DataGridView1.Columns(e.ColumnIndex).DefaultCellStyle.BackColor = Color.White
                 ' Stops the default painting, which would otherwise draw the text and borders on
                 ' every row.
@@ -266,8 +270,8 @@ Public Class UserManagement_form
     End Sub
 
     Private Sub cboGroup_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboGroup.SelectedIndexChanged
-        ' Unlike the other filters, this keeps the current offset and page count.
-        ReloadPage()
+        ' Like the other filters, this recounts the data and returns to page 1.
+        ReloadDataFromServer()
     End Sub
 
     Private Sub btnBrowseGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseGroup.Click
@@ -317,6 +321,9 @@ Public Class UserManagement_form
             form.Text = "Print " & Me.Text
             form.CrystalReportViewer1.ReportSource = rpt
             form.ShowDialog()
+            form.Dispose()
+            rpt.Close()
+            rpt.Dispose()
         Else
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
         End If
