@@ -29,6 +29,7 @@ Public Class Ekspedisi_Operation_form
 
             Dim dt As New DataTable
             lib_ekspedisi.get_data(dt, txtId.Text, "", "All")
+            KeepExact(dt, "id", txtId.Text)
 
             ' When no row matches, the fields keep their defaults and the status labels keep their
             ' "..." text.
@@ -129,6 +130,7 @@ Public Class Ekspedisi_Operation_form
             IsError = True
         Else
             lib_ekspedisi.get_data(dt, txtId.Text, "", "All")
+            KeepExact(dt, "id", txtId.Text)
             If int_operation = "Simpan" Then
                 If dt.Rows.Count > 0 Then
                     ErrPro.SetError(txtId, "Kode sudah terdaftar.")
@@ -153,6 +155,7 @@ Public Class Ekspedisi_Operation_form
             ' The duplicate name check runs only when adding a record.
             If int_operation = "Simpan" Then
                 lib_ekspedisi.get_data(dt, "", txtNama.Text, "All")
+                KeepExact(dt, "nama", txtNama.Text)
                 If dt.Rows.Count > 0 Then
                     ErrPro.SetError(txtNama, "Nama sudah terdaftar.")
                     IsError = True

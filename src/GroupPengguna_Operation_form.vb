@@ -96,12 +96,6 @@ Public Class GroupPengguna_Operation_form
         End If
     End Sub
 
-    Private Sub KeepExact(ByVal tbl As DataTable, ByVal column As String, ByVal value As String)
-        For i As Integer = tbl.Rows.Count - 1 To 0 Step -1
-            If Not String.Equals(RTrim(tbl.Rows(i).Item(column).ToString), RTrim(value), StringComparison.OrdinalIgnoreCase) Then tbl.Rows.RemoveAt(i)
-        Next
-    End Sub
-
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub

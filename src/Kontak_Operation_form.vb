@@ -24,6 +24,7 @@ Public Class Kontak_Operation_form
 
             Dim dt As New DataTable
             lib_kontak.get_data(dt, txtId.Text, "", "All")
+            KeepExact(dt, "id", txtId.Text)
 
             If dt.Rows.Count > 0 Then
                 txtNama.Text = Trim(dt.Rows(0).Item("nama"))
@@ -113,6 +114,7 @@ Public Class Kontak_Operation_form
             IsError = True
         Else
             lib_kontak.get_data(dt, txtId.Text, "", "All")
+            KeepExact(dt, "id", txtId.Text)
             If int_operation = "Simpan" And dt.Rows.Count > 0 Then
                 ErrPro.SetError(txtId, "Kode sudah terdaftar.")
                 IsError = True
@@ -128,6 +130,7 @@ Public Class Kontak_Operation_form
             IsError = True
         ElseIf int_operation = "Simpan" Then
             lib_kontak.get_data(dt, "", txtNama.Text, "All")
+            KeepExact(dt, "nama", txtNama.Text)
             If dt.Rows.Count > 0 Then
                 ErrPro.SetError(txtNama, "Nama sudah terdaftar.")
                 IsError = True

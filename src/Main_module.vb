@@ -93,6 +93,16 @@ Module Main_module
         End If
     End Function
 
+    ''' <summary>
+    ''' Keeps only the rows whose column equals value as the database compares it (case and
+    ''' trailing spaces aside), for lookups whose LIKE also matches longer codes and names.
+    ''' </summary>
+    Public Sub KeepExact(ByVal tbl As DataTable, ByVal column As String, ByVal value As String)
+        For i As Integer = tbl.Rows.Count - 1 To 0 Step -1
+            If Not String.Equals(RTrim(tbl.Rows(i).Item(column).ToString), RTrim(value), StringComparison.OrdinalIgnoreCase) Then tbl.Rows.RemoveAt(i)
+        Next
+    End Sub
+
     Public Function SqlText(ByVal value As String) As String
         Return Replace(Replace(value, "\", "\\"), "'", "''")
     End Function

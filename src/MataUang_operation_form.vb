@@ -17,6 +17,7 @@ Public Class MataUang_operation_form
             Dim dt As New DataTable
 
             lib_currency.get_data(dt, txtId.Text, "", "All")
+            KeepExact(dt, "id", txtId.Text)
             If dt.Rows.Count > 0 Then
                 txtNama.Text = Trim(CType(dt.Rows(0)("nama"), String))
                 ' NumericUpDown rejects values outside its Minimum and Maximum, so a stored rate
@@ -47,6 +48,7 @@ Public Class MataUang_operation_form
             IsError = True
         Else
             lib_currency.get_data(dt, txtId.Text, "", "All")
+            KeepExact(dt, "id", txtId.Text)
 
             If int_operation = "Simpan" Then
                 If (dt.Rows.Count > 0) Then
@@ -70,6 +72,7 @@ Public Class MataUang_operation_form
             IsError = True
         ElseIf int_operation = "Simpan" Then
             lib_currency.get_data(dt, "", txtNama.Text, "All")
+            KeepExact(dt, "nama", txtNama.Text)
 
             If (dt.Rows.Count > 0) Then
                 ErrPro.SetError(txtNama, "Nama sudah terdaftar.")

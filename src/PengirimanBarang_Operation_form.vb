@@ -137,6 +137,7 @@ Public Class PengirimanBarang_Operation_form
     Private Sub cboTujuanKirim_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboTujuanKirim.SelectedIndexChanged
         Dim dt As New DataTable
         lib_tujuan_operation.get_data(dt, "", cboTujuanKirim.Text, "All")
+        KeepExact(dt, "nama", cboTujuanKirim.Text)
 
         If dt.Rows.Count > 0 Then
             txtAlamat.Text = Trim(CStr(dt.Rows(0).Item("alamat")))
@@ -168,6 +169,7 @@ Public Class PengirimanBarang_Operation_form
     Private Sub cboEkspedisi_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboEkspedisi.SelectedIndexChanged
         Dim dt As New DataTable
         lib_ekspedisi_operation.get_data(dt, "", cboEkspedisi.Text, "Y")
+        KeepExact(dt, "nama", cboEkspedisi.Text)
 
         If dt.Rows.Count > 0 Then ' sudah dibatasi kalo nama cuma 1 bisa dapat 1 data
             Dim caraBayar As String = Trim(CStr(dt.Rows(0).Item("cara_bayar")))

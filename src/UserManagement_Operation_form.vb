@@ -18,6 +18,7 @@ Public Class UserManagement_Operation_form
 
             Dim dt_data As New DataTable
             Call lib_user_management.get_data(dt_data, Me.txtId.Text, "", "All")
+            Call KeepExact(dt_data, "id", Me.txtId.Text)
 
             If dt_data.Rows.Count > 0 Then
                 Me.txtNama.Text = Trim(dt_data.Rows(0).Item("nama"))
@@ -59,6 +60,7 @@ Public Class UserManagement_Operation_form
             bReturn = True
         Else
             Call Me.lib_user_management.get_data(dt_check, Me.txtId.Text, "", "All")
+            Call KeepExact(dt_check, "id", Me.txtId.Text)
 
             If int_operation = "Simpan" Then
                 If dt_check.Rows.Count > 0 Then
@@ -81,6 +83,7 @@ Public Class UserManagement_Operation_form
         Else
             If int_operation = "Simpan" Then
                 Call Me.lib_user_management.get_data(dt_check, "", Me.txtNama.Text, "All")
+                Call KeepExact(dt_check, "nama", Me.txtNama.Text)
 
                 If dt_check.Rows.Count > 0 Then
                     Me.ErrPro.SetError(Me.txtNama, "Nama sudah terdaftar.")

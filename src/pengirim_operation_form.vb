@@ -22,6 +22,7 @@ Public Class Pengirim_operation_form
             ' In edit mode the record is looked up by code. If no row comes back, the fields stay
             ' blank and the status labels keep their placeholders.
             lib_pengirim.get_data(lib_datatable, Me.txtId.Text, "", "All")
+            KeepExact(lib_datatable, "id", Me.txtId.Text)
             If lib_datatable.Rows.Count > 0 Then
                 Me.txtNama.Text = Trim(CStr(lib_datatable.Rows(0)("nama")))
                 Me.chkAktivasi.Checked = lib_reform.SetYNToBoolean(CStr(lib_datatable.Rows(0)("active")))
@@ -63,6 +64,7 @@ Public Class Pengirim_operation_form
             ' One lookup serves both modes. When saving new, a hit means a duplicate. When
             ' editing, a miss means the record is gone.
             lib_pengirim.get_data(lib_datatable, Me.txtId.Text, "", "All")
+            KeepExact(lib_datatable, "id", Me.txtId.Text)
             If Me.int_operation = "Simpan" Then
                 If lib_datatable.Rows.Count > 0 Then
                     Me.ErrPro.SetError(Me.txtId, "Kode sudah terdaftar.")
@@ -86,6 +88,7 @@ Public Class Pengirim_operation_form
             ' Only new records are checked for a duplicate name, so an edit can keep its own name.
             If Me.int_operation = "Simpan" Then
                 lib_pengirim.get_data(lib_datatable, "", Me.txtNama.Text, "All")
+                KeepExact(lib_datatable, "nama", Me.txtNama.Text)
                 If lib_datatable.Rows.Count > 0 Then
                     Me.ErrPro.SetError(Me.txtNama, "Nama sudah terdaftar.")
                     IsError = True
