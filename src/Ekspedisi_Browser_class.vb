@@ -58,6 +58,7 @@ Public Class Ekspedisi_Browser_class
                                    "   active = 'Y' ", _
                                    ret_hasil, tbl_total)
 
+        If tbl_total.Rows.Count = 0 Then Return 0
         Return tbl_total.Rows(0).Item("total_data")
     End Function
 

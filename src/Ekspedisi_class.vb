@@ -58,6 +58,7 @@ Public Class Ekspedisi_class
                                    "   A.nama LIKE '" & escape_sql(nama) & "' AND " &
                                    "   A.active LIKE '" & escape_sql(aktif) & "'", ret_hasil, tbl_hitung)
         ' COUNT returns one row even with no matches, giving 0.
+        If tbl_hitung.Rows.Count = 0 Then Return 0
         Return CInt(tbl_hitung.Rows(0)("total_data"))
     End Function
 

@@ -15,6 +15,7 @@ Public Class GroupPengguna_Browser_class
         Dim tbl As New DataTable
         lib_data_remote.GetExecute("SELECT COUNT(id) AS total_data FROM tb_sys_usr_grp WHERE id LIKE @p0 AND nama LIKE @p1 AND active = 'Y'", _
                                    filter(id, nama, order_by, 0, 0), ret_hasil, tbl)
+        If tbl.Rows.Count = 0 Then Return 0
         Return CInt(tbl.Rows(0).Item("total_data"))
     End Function
 

@@ -134,6 +134,7 @@ Public Class Kontak_Browser_class
             "   A.tipe_layanan LIKE '" + aman_sql(area) + "' AND " + _
             "   A.active = 'Y' ", ret_hasil, tbl)
             ' COUNT always yields exactly one row when the query runs, so Rows(0) exists.
+            If tbl.Rows.Count = 0 Then Return 0
             get_hitung_data = CInt(tbl.Rows(0)("total_data"))
         End With
     End Function

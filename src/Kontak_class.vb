@@ -28,6 +28,7 @@ Public Class Kontak_class
         nama_pengirim = Replace(nama_pengirim, "Seluruh", "") & "%"
         area = Replace(area, "Seluruh", "") & "%"
         lib_data_remote.GetExecute("SELECT    COUNT(A.id) AS total_data FROM    db_express.tb_exp_mst_des A INNER JOIN    db_express.tb_exp_mst_snd B ON A.id_pengirim = B.id WHERE    A.id LIKE '" & escape_sql(id) & "' AND    A.nama LIKE '" & escape_sql(nama) & "' AND    A.kontak LIKE '" & escape_sql(kontak) & "' AND    B.nama LIKE '" & escape_sql(nama_pengirim) & "' AND    A.tipe_layanan LIKE '" & escape_sql(area) & "' AND    A.active LIKE '" & escape_sql(aktif) & "'", ret_hasil, tbl_tujuan)
+        If tbl_tujuan.Rows.Count = 0 Then Return 0
         Return tbl_tujuan.Rows(0).Item("total_data")
     End Function
     Private Shared Function escape_sql(ByVal nilai As String) As String

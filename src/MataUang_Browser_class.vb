@@ -58,6 +58,7 @@ Public Class MataUang_Browser_class
         )
 
         ' COUNT returns one row even when nothing matches, so Rows(0) then holds 0.
+        If tblTemp.Rows.Count = 0 Then Return 0
         Return tblTemp.Rows(0).Item("total_data")
     End Function
 

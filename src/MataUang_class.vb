@@ -34,6 +34,7 @@ Public Class MataUang_class
                             "   id LIKE '" & sql_escape(id) & "' AND " & _
                             "   nama LIKE '" & sql_escape(nama) & "' AND " & _
                             "   active LIKE '" & sql_escape(aktif) & "'", ret_hasil, hitung_tbl)
+        If hitung_tbl.Rows.Count = 0 Then Return 0
         Return hitung_tbl.Rows(0).Item("total_data")
     End Function
 End Class

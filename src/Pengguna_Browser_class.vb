@@ -66,6 +66,7 @@ Public Class Pengguna_Browser_class
                     "   id_group LIKE '" & sql_escape(id_group) & "' AND " & _
                     "   active = 'Y'", ret_hasil, tbl_jumlah_data)
 
+        If tbl_jumlah_data.Rows.Count = 0 Then Return 0
         Return CInt(tbl_jumlah_data.Rows(0)("total_data"))
     End Function
 

@@ -76,6 +76,7 @@ Public Class Pengirim_Browser_class
                                    ret_hasil, tbl_hitung)
         ' COUNT returns exactly one row, so Rows(0) exists once the query has run. The value is
         ' converted to Integer on return.
+        If tbl_hitung.Rows.Count = 0 Then Return 0
         Return tbl_hitung.Rows(0).Item("total_data")
     End Function
 

@@ -53,6 +53,7 @@ Public Class Pengirim_class
                   "   active LIKE '" & sql_escape(aktif) & "'", ret_hasil, tb)
 
         ' COUNT always returns one row, giving zero when nothing matches.
+        If tb.Rows.Count = 0 Then Return 0
         Return CInt(tb.Rows(0)("total_data"))
     End Function
 End Class

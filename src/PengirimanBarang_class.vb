@@ -123,6 +123,7 @@ Public Class PengirimanBarang_class
                             "    A.jenis_barang LIKE '" & aman_sql(jenis_barang) & "'", ret_hasil, tbl_slide)
 
         ' COUNT returns a single row, holding 0 when nothing matches.
+        If tbl_slide.Rows.Count = 0 Then Return 0
         Return CInt(tbl_slide.Rows(0)("total_data"))
     End Function
 End Class

@@ -57,6 +57,7 @@ Public Class UserManagement_class
                                    "   B.nama LIKE '" & escape_sql(nama_group) & "'", ret_hasil, tbl_pengguna)
         ' COUNT always yields exactly one row, holding 0 when nothing matches, so Rows(0) exists
         ' whenever the query succeeds.
+        If tbl_pengguna.Rows.Count = 0 Then Return 0
         get_hitung_data = tbl_pengguna.Rows(0).Item("total_data")
     End Function
 
