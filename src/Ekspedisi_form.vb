@@ -197,6 +197,8 @@ Public Class Ekspedisi_form
             .int_operation = "Simpan"
             .ShowDialog()
         End With
+        total_data = lib_ekspedisi.get_hitung_data(txtFilterId.Text, txtFilterName.Text, cboFilterStatus.Text)
+        total_halaman = CInt(Math.Ceiling(total_data / limit))
         Seleksi(form.txtId.Text)
     End Sub
 

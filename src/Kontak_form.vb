@@ -279,6 +279,8 @@ Public Class Kontak_form
         End With
         ' Reloads the current page and reselects the saved id. If that id is not on this page, the
         ' first row is selected.
+        total_data = lib_kontak.get_hitung_data(txtFilterId.Text, txtFilterName.Text, txtKontak.Text, cboFilterStatus.Text, cboPengirim.Text, cboArea.Text)
+        total_halaman = Math.Ceiling(total_data / limit)
         Seleksi(jendela.txtId.Text)
     End Sub
 

@@ -208,6 +208,8 @@ Public Class MataUang_form
             .ShowDialog()
         End With
         ' This selects the record by the Id left in the dialog after it closes.
+        total_data = lib_currency.get_hitung_data(txtFilterId.Text, txtFilterName.Text, cboFilterStatus.Text)
+        total_halaman = CInt(Math.Ceiling(total_data / limit))
         Seleksi(frmSwift.txtId.Text)
     End Sub
 

@@ -215,6 +215,8 @@ Public Class Pengirim_form
             .ShowDialog()
         End With
 
+        total_data = lib_pengirim.get_hitung_data(Me.txtFilterId.Text, Me.txtFilterName.Text, Me.cboFilterStatus.Text)
+        total_halaman = CInt(Math.Ceiling(total_data / limit))
         Seleksi(frm_ope.txtId.Text)
     End Sub
 

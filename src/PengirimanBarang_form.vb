@@ -273,6 +273,8 @@ Public Class PengirimanBarang_form
         End With
         ' After the dialog closes, selects the row whose number matches txtNomor on the reloaded
         ' current page.
+        Me.total_data = Me.lib_pengiriman.get_hitung_data(dtpDari.Value, dtpSampai.Value, cboEkspedisi.Text, Me.txtNoTransaksi.Text, Me.txtNoResi.Text, cboTipeLayanan.Text, cboPengirim.Text, cboPenerima.Text, cboBarang.Text)
+        Me.total_halaman = Math.Ceiling(Me.total_data / Me.limit)
         Call Me.Seleksi(frm.txtNomor.Text)
     End Sub
 

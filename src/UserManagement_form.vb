@@ -235,6 +235,8 @@ Public Class UserManagement_form
             .btnSimpan.Text = "&Simpan"
             .ShowDialog()
         End With
+        total_data = lib_pengguna.get_hitung_data(New DataTable, txtFilterId.Text, txtFilterName.Text, cboFilterStatus.Text, cboGroup.Text)
+        total_halaman = Math.Ceiling(total_data / limit)
         Seleksi(form.txtId.Text)
     End Sub
 
