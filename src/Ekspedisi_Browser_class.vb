@@ -26,6 +26,7 @@ Public Class Ekspedisi_Browser_class
                                    "   no_account LIKE '" & escape_sql(no_account) & "' AND " & _
                                    "   nama LIKE '" & escape_sql(nama) & "' AND " & _
                                    "   active = 'Y' " & _
+                                   "ORDER BY id " & _
                                    "LIMIT " & limit & " " & _
                                    "OFFSET " & offset & "", _
                                    ret_hasil, tbl_ekspedisi)

@@ -31,6 +31,8 @@ Public Class GroupPengguna_class
                                    "   id LIKE '" & escape_sql(id) & "' AND " & _
                                    "   nama LIKE '" & escape_sql(nama) & "' AND " & _
                                    "   active LIKE '" & escape_sql(aktif) & "' " & _
+                                   "ORDER BY " & _
+                                   "   id " & _
                                    "LIMIT " & limit & " OFFSET " & offset & _
                                    "", ret_hasil, tbl_grouppengguna)
     End Sub

@@ -24,6 +24,7 @@ Public Class MataUang_Browser_class
             "id LIKE '" & escape_sql(id) & "' AND " & _
             "nama LIKE '" & escape_sql(nama) & "' AND " & _
             "active = 'Y' " & _
+            "ORDER BY id " & _
             "LIMIT " & limit & " OFFSET " & offset & "", _
             ret_hasil, _
             tbl_currency _

@@ -18,7 +18,7 @@ Public Class MataUang_class
                             "WHERE " & _
                             "   id LIKE '" & sql_escape(id) & "' AND " & _
                             "   nama LIKE '" & sql_escape(nama) & "' AND " & _
-                            "   active LIKE '" & sql_escape(aktif) & "' LIMIT " & limit & " OFFSET " & offset & "", ret_hasil, tbl_bank)
+                            "   active LIKE '" & sql_escape(aktif) & "' ORDER BY id LIMIT " & limit & " OFFSET " & offset & "", ret_hasil, tbl_bank)
     End Sub
     Public Function get_hitung_data(id As String, nama As String, aktif As String) As Integer
         Dim hitung_tbl As New DataTable

@@ -36,7 +36,7 @@ Public Class Pengguna_Browser_class
                 "   id LIKE '" & sql_escape(id) & "' AND " & _
                 "   nama LIKE '" & sql_escape(nama) & "' AND " & _
                 "   id_group LIKE '" & sql_escape(id_group) & "' AND " & _
-                "   active = 'Y' LIMIT " & limit & " OFFSET " & offset & "", ret_hasil, tbl_pengguna)
+                "   active = 'Y' ORDER BY id LIMIT " & limit & " OFFSET " & offset & "", ret_hasil, tbl_pengguna)
 
     End Sub
 
