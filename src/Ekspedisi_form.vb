@@ -215,6 +215,7 @@ Public Class Ekspedisi_form
             .int_operation = "Ubah"
             .txtId.Text = Id
             .ShowDialog()
+            .Dispose()
         End With
         Seleksi(Id)
     End Sub

@@ -226,6 +226,7 @@ Public Class GroupPengguna_form
             .btnSimpan.Text = "&Ubah"
             .txtId.Text = key
             .ShowDialog()
+            .Dispose()
         End With
         Me.Seleksi(key)
     End Sub

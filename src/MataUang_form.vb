@@ -225,6 +225,7 @@ Public Class MataUang_form
             .int_operation = "Ubah"
             .txtId.Text = Id
             .ShowDialog()
+            .Dispose()
         End With
         Seleksi(Id)
     End Sub

@@ -232,6 +232,7 @@ Public Class Pengirim_form
             .int_operation = "Ubah"
             .txtId.Text = strId
             .ShowDialog()
+            .Dispose()
         End With
 
         Seleksi(strId)

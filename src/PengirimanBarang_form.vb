@@ -287,6 +287,7 @@ Public Class PengirimanBarang_form
             .btnSimpan.Text = "&Ubah"
             .txtNomor.Text = idx
             .ShowDialog()
+            .Dispose()
         End With
         Call Me.Seleksi(idx)
     End Sub

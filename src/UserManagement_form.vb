@@ -251,6 +251,7 @@ Public Class UserManagement_form
             .btnSimpan.Text = "&Ubah"
             .txtId.Text = Id
             .ShowDialog()
+            .Dispose()
         End With
         Seleksi(Id)
     End Sub
