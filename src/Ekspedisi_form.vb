@@ -279,6 +279,8 @@ Public Class Ekspedisi_form
             report.Text = "Print " & Me.Text
             report.CrystalReportViewer1.ReportSource = rpt
             report.ShowDialog()
+            rpt.Close()
+            rpt.Dispose()
         Else
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
         End If

@@ -305,6 +305,8 @@ Public Class GroupPengguna_form
                         f.Text = "Print " & Me.Text
                         f.CrystalReportViewer1.ReportSource = rpt
                         f.ShowDialog()
+                        rpt.Close()
+                        rpt.Dispose()
                     Else
                         MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
                     End If
@@ -336,6 +338,8 @@ Public Class GroupPengguna_form
                         f.Text = "Print Otorisasi"
                         f.CrystalReportViewer1.ReportSource = rpt
                         f.ShowDialog()
+                        rpt.Close()
+                        rpt.Dispose()
                     Else
                         MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
                     End If
@@ -370,6 +374,8 @@ Public Class GroupPengguna_form
                         f.Text = "Print Otorisasi"
                         f.CrystalReportViewer1.ReportSource = rpt
                         f.ShowDialog()
+                        rpt.Close()
+                        rpt.Dispose()
                     Else
                         MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
                     End If

@@ -282,6 +282,8 @@ Public Class MataUang_form
             newfrm.Text = "Print " & Me.Text
             newfrm.CrystalReportViewer1.ReportSource = rpt
             newfrm.ShowDialog()
+            rpt.Close()
+            rpt.Dispose()
         Else
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
         End If

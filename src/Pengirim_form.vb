@@ -296,6 +296,8 @@ Public Class Pengirim_form
             form_view.Text = "Print " & Me.Text
             form_view.CrystalReportViewer1.ReportSource = rptPengirim
             form_view.ShowDialog()
+            rptPengirim.Close()
+            rptPengirim.Dispose()
         Else
             ' When the filter matches nothing, no report is built.
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
@@ -339,6 +341,8 @@ Public Class Pengirim_form
             ' This prints one uncollated copy straight to the printer with no preview, unlike the
             ' list print, which opens the viewer.
             rptPengirim_Amplop.PrintToPrinter(1, False, 0, 0)
+            rptPengirim_Amplop.Close()
+            rptPengirim_Amplop.Dispose()
         Else
             MsgBox("Tidak ada data yang ditampilkan.", MsgBoxStyle.Critical, var_software_nama)
         End If
