@@ -400,6 +400,7 @@ Public Class Kontak_form
             cr.SetParameterValue(0, var_company_nama)
             cr.SetParameterValue(1, var_user_nama & " | " & var_user_group_nama)
 
+            cr.PrintOptions.PrinterName = var_printer
             cr.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
             cr.PrintOptions.PaperSize = papersize.RawKind
             ' Prints one uncollated copy straight to the printer. A page range of 0, 0 prints all

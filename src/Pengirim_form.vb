@@ -336,6 +336,7 @@ Public Class Pengirim_form
             rptPengirim_Amplop.SetParameterValue(1, var_user_nama & " | " & var_user_group_nama)
 
             'passing printer and paper to crystal report
+            rptPengirim_Amplop.PrintOptions.PrinterName = var_printer
             rptPengirim_Amplop.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Portrait
             rptPengirim_Amplop.PrintOptions.PaperSize = CType(PaperSize.RawKind, CrystalDecisions.Shared.PaperSize)
             ' This prints one uncollated copy straight to the printer with no preview, unlike the
