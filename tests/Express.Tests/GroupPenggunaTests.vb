@@ -1,4 +1,4 @@
-' Groups, their rights and their prints (issue 7), through the classes GroupPengguna_form,
+' Groups, their rights and their prints, through the classes GroupPengguna_form,
 ' Otorisasi_form and GroupPengguna_Dialog_form use.
 <Collection("Database")>
 Public Class GroupPenggunaTests

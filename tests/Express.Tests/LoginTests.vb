@@ -1,4 +1,4 @@
-' The start (issue 3): the login, the remembered login, the connection and the rights tabs, through
+' The start: the login, the remembered login, the connection and the rights tabs, through
 ' Login_class, Database_class and Main_Otorisasi_class as Login_form and Main_form join them.
 <Collection("Database")>
 Public Class LoginTests

@@ -1,4 +1,4 @@
-' Preferences and printer setup (issue 8, jobs 2 and 3): Pengaturan_form over Pengaturan_class and
+' Preferences and printer setup: Pengaturan_form over Pengaturan_class and
 ' Login_class, Printer_form over Printer_class, as the next login reads them.
 <Collection("Database")>
 Public Class PengaturanTests

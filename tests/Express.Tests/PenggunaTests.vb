@@ -1,4 +1,4 @@
-' Users and the change of password (issue 7), through the classes UserManagement_form, its
+' Users and the change of password, through the classes UserManagement_form, its
 ' dialog, the group and user pickers and GantiPassword_form use.
 <Collection("Database")>
 Public Class PenggunaTests

@@ -1,4 +1,4 @@
-' The company profile (issue 8, job 1): Profil_form over Profil_class and Location_module.
+' The company profile: Profil_form over Profil_class and Location_module.
 <Collection("Database")>
 Public Class ProfilTests
     <Fact>
