@@ -134,7 +134,7 @@ Public Class GroupPengguna_form
         End Try
     End Function
 
-    Private Sub Department_form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub GroupPengguna_form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The same permission code drives the toolbar and the context menu, so both offer the same
         ' commands.
         Me.lib_otorisasi.get_otorisasi_command("EXP.01.007", Me.btnBaru, Me.btnUbah, Me.btnHapus, Me.btnOtorisasi, Me.btnCetak)
@@ -145,7 +145,7 @@ Public Class GroupPengguna_form
         ReloadDataFromServer()
     End Sub
 
-    Private Sub Department_form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub GroupPengguna_form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then Me.Close()
     End Sub
 

@@ -62,7 +62,7 @@ Public Class Pengguna_Browser_form
             lblStatus.Text = "..."
         End Try
     End Sub
-    Private Sub group_penggunaBrowse_form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Pengguna_Browser_form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblBasedOn.Text = "Cari berdasarkan " & order_by & " :"
         Call ReloadDataFromServer()
     End Sub

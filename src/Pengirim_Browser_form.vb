@@ -84,7 +84,7 @@ Public Class Pengirim_Browser_form
         End Try
 
     End Sub
-    Private Sub MataUang_Browser_form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Pengirim_Browser_form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         lblBasedOn.Text = "Cari berdasarkan " & order_by & " :"
 
         ReloadDataFromServer()

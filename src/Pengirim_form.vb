@@ -138,7 +138,7 @@ Public Class Pengirim_form
             AmbilKey = ""
         End Try
     End Function
-    Private Sub Tujuan_form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Pengirim_form_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The same permission code goes to the toolbar and to the context menu, so both enable the
         ' same actions.
         lib_otorisasi.get_otorisasi_command("EXP.02.003", btnBaru, btnUbah, btnHapus, btnCetak, btnCetakLabel)
