@@ -16,7 +16,7 @@ Public Class GroupPengguna_Operation_class
         Return Replace(Replace(value, "\", "\\"), "'", "''")
     End Function
 
-    Sub get_data(ByRef tbl_department As DataTable, ByVal id As String, ByVal nama As String, ByVal active As String)
+    Sub get_data(ByRef tbl_grouppengguna As DataTable, ByVal id As String, ByVal nama As String, ByVal active As String)
         ' Matching is by substring, so "A1" also matches "A10". An empty filter becomes "%%",
         ' which is collapsed to "%" below and then matches every row.
         id = "%" & id & "%"
@@ -31,7 +31,7 @@ Public Class GroupPengguna_Operation_class
                                   "  tb_sys_usr_grp WHERE   " & _
                                   "  id LIKE '" & SqlText(id) & "' AND   " & _
                                   "  nama LIKE '" & SqlText(nama) & "' AND   " & _
-                                  "  active LIKE '" & SqlText(active) & "'", ret_hasil, tbl_department)
+                                  "  active LIKE '" & SqlText(active) & "'", ret_hasil, tbl_grouppengguna)
     End Sub
 
     ''' <summary>

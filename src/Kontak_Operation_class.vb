@@ -1,6 +1,6 @@
 Public Class Kontak_Operation_class
     Public ret_hasil As String = ""
-    Sub get_data(ByRef tbl_ekspedisi As DataTable, ByVal id As String, ByVal nama As String, ByVal active As String)
+    Sub get_data(ByRef tbl_tujuan As DataTable, ByVal id As String, ByVal nama As String, ByVal active As String)
         ' Wraps the filter for a substring match, so "12" becomes "%12%". Collapsing "%%" turns an
         ' empty filter into a plain "%", which matches every row.
         id = Replace("%" & id & "%", "%%", "%")
@@ -18,7 +18,7 @@ Public Class Kontak_Operation_class
                                    "WHERE  " & _
                                    "   A.id LIKE '" & sql_text(id) & "' AND  " & _
                                    "   A.nama LIKE '" & sql_text(nama) & "' AND  " & _
-                                   "   A.active LIKE '" & sql_text(active) & "'", ret_hasil, tbl_ekspedisi)
+                                   "   A.active LIKE '" & sql_text(active) & "'", ret_hasil, tbl_tujuan)
     End Sub
     Function get_code() As String
         Dim tbl As New DataTable

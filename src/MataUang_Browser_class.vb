@@ -68,7 +68,7 @@ Public Class MataUang_Browser_class
     ''' ahead of the sorted names.
     ''' </summary>
     Public Sub set_combo(ByRef combo As ComboBox, ByVal nilai_pertama As String, ByVal nilai_default As String)
-        Dim tbl_bank As DataTable = New DataTable
+        Dim tbl_currency As DataTable = New DataTable
 
         lib_data_remote.GetExecute( _
             "SELECT " & _
@@ -78,7 +78,7 @@ Public Class MataUang_Browser_class
             "active = 'Y' " & _
             "ORDER BY nama", _
             ret_hasil, _
-            tbl_bank _
+            tbl_currency _
         )
 
         combo.Items.Clear()
@@ -86,9 +86,9 @@ Public Class MataUang_Browser_class
             combo.Items.Add(nilai_pertama)
         End If
 
-        If tbl_bank.Rows.Count > 0 Then
-            For baris = 0 To tbl_bank.Rows.Count - 1
-                combo.Items.Add(Trim(tbl_bank.Rows(baris).Item(0)))
+        If tbl_currency.Rows.Count > 0 Then
+            For baris = 0 To tbl_currency.Rows.Count - 1
+                combo.Items.Add(Trim(tbl_currency.Rows(baris).Item(0)))
             Next
         End If
 
@@ -110,21 +110,21 @@ Public Class MataUang_Browser_class
     ''' No active filter is applied here, so inactive currencies still resolve. An unknown id gives
     ''' "".
     ''' </summary>
-    Function get_nama(ByVal id_bank As String) As String
-        Dim tbl_bank As DataTable = New DataTable
+    Function get_nama(ByVal id_currency As String) As String
+        Dim tbl_currency As DataTable = New DataTable
 
         lib_data_remote.GetExecute( _
             "SELECT " & _
             "nama " & _
             "FROM db_cures.tb_set_cur " & _
             "WHERE " & _
-            "id = '" & escape_sql(id_bank) & "'", _
+            "id = '" & escape_sql(id_currency) & "'", _
             ret_hasil, _
-            tbl_bank _
+            tbl_currency _
         )
 
-        If tbl_bank.Rows.Count > 0 Then
-            Return Trim(tbl_bank.Rows(0).Item("nama"))
+        If tbl_currency.Rows.Count > 0 Then
+            Return Trim(tbl_currency.Rows(0).Item("nama"))
         Else
             Return ""
         End If
@@ -133,21 +133,21 @@ Public Class MataUang_Browser_class
     ''' <summary>
     ''' Exact name match. If several rows share a name, the first row returned decides the id.
     ''' </summary>
-    Function get_id(ByVal nama_bank As String) As String
-        Dim tbl_bank As DataTable = New DataTable
+    Function get_id(ByVal nama_currency As String) As String
+        Dim tbl_currency As DataTable = New DataTable
 
         lib_data_remote.GetExecute( _
             "SELECT " & _
             "id " & _
             "FROM db_cures.tb_set_cur " & _
             "WHERE " & _
-            "nama = '" & escape_sql(nama_bank) & "'", _
+            "nama = '" & escape_sql(nama_currency) & "'", _
             ret_hasil, _
-            tbl_bank _
+            tbl_currency _
         )
 
-        If tbl_bank.Rows.Count > 0 Then
-            Return Trim(tbl_bank.Rows(0).Item("id"))
+        If tbl_currency.Rows.Count > 0 Then
+            Return Trim(tbl_currency.Rows(0).Item("id"))
         Else
             Return ""
         End If

@@ -3,7 +3,7 @@ Public Class MataUang_class
     Private Function sql_escape(nilai As String) As String
         Return Replace(Replace(nilai, "\", "\\"), "'", "''")
     End Function
-    Public Sub get_data(ByRef tbl_bank As DataTable, id As String, nama As String, aktif As String, limit As Integer, offset As Integer)
+    Public Sub get_data(ByRef tbl_currency As DataTable, id As String, nama As String, aktif As String, limit As Integer, offset As Integer)
         ' Wraps the text in % for a contains-match, e.g. "US" gives "%US%"; an empty value gives
         ' "%%", which collapses to "%" and matches every row.
         id = Replace("%" & id & "%", "%%", "%")
@@ -18,7 +18,7 @@ Public Class MataUang_class
                             "WHERE " & _
                             "   id LIKE '" & sql_escape(id) & "' AND " & _
                             "   nama LIKE '" & sql_escape(nama) & "' AND " & _
-                            "   active LIKE '" & sql_escape(aktif) & "' ORDER BY id LIMIT " & limit & " OFFSET " & offset & "", ret_hasil, tbl_bank)
+                            "   active LIKE '" & sql_escape(aktif) & "' ORDER BY id LIMIT " & limit & " OFFSET " & offset & "", ret_hasil, tbl_currency)
     End Sub
     Public Function get_hitung_data(id As String, nama As String, aktif As String) As Integer
         Dim hitung_tbl As New DataTable

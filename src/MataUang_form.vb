@@ -201,8 +201,8 @@ Public Class MataUang_form
     End Sub
 
     Private Sub btnBaru_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBaru.Click, mBaru.Click
-        Dim frmSwift As New MataUang_operation_form
-        With frmSwift
+        Dim frmMataUang As New MataUang_operation_form
+        With frmMataUang
             .btnSimpan.Text = "&Simpan"
             .int_operation = "Simpan"
             .ShowDialog()
@@ -210,7 +210,7 @@ Public Class MataUang_form
         ' This selects the record by the Id left in the dialog after it closes.
         total_data = lib_currency.get_hitung_data(txtFilterId.Text, txtFilterName.Text, cboFilterStatus.Text)
         total_halaman = CInt(Math.Ceiling(total_data / limit))
-        Seleksi(frmSwift.txtId.Text)
+        Seleksi(frmMataUang.txtId.Text)
     End Sub
 
     Private Sub btnUbah_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUbah.Click, mUbah.Click
@@ -219,8 +219,8 @@ Public Class MataUang_form
 
         If Id = "" Then Exit Sub
 
-        Dim frmSwift As New MataUang_operation_form
-        With frmSwift
+        Dim frmMataUang As New MataUang_operation_form
+        With frmMataUang
             .btnSimpan.Text = "&Ubah"
             .int_operation = "Ubah"
             .txtId.Text = Id
@@ -235,8 +235,8 @@ Public Class MataUang_form
         Id = AmbilKey(0)
         If Id = "" Then Exit Sub
 
-        Dim frmSwift As New MataUang_operation_form
-        With frmSwift
+        Dim frmMataUang As New MataUang_operation_form
+        With frmMataUang
             .btnSimpan.Text = "&Hapus"
             .int_operation = "Hapus"
             .txtId.Text = Id

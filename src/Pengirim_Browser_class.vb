@@ -124,7 +124,7 @@ Public Class Pengirim_Browser_class
     ''' No active filter here, unlike the search, so inactive senders still resolve. Returns an
     ''' empty string when the code is not found.
     ''' </summary>
-    Public Function get_nama(ByVal id_bank As String) As String
+    Public Function get_nama(ByVal id_pengirim As String) As String
         Dim tbl_data As New DataTable
 
         lib_data_remote.GetExecute("SELECT " & _
@@ -132,7 +132,7 @@ Public Class Pengirim_Browser_class
                                    "FROM " & _
                                    "   db_express.tb_exp_mst_snd " & _
                                    "WHERE " & _
-                                   "   id = '" & escape_sql(id_bank) & "'", ret_hasil, tbl_data)
+                                   "   id = '" & escape_sql(id_pengirim) & "'", ret_hasil, tbl_data)
         If tbl_data.Rows.Count > 0 Then
             Return Trim(tbl_data.Rows(0).Item("nama"))
         Else
@@ -140,7 +140,7 @@ Public Class Pengirim_Browser_class
         End If
     End Function
 
-    Public Function get_id(ByVal nama_bank As String) As String
+    Public Function get_id(ByVal nama_pengirim As String) As String
         Dim tbl_data As New DataTable
 
         lib_data_remote.GetExecute("SELECT " & _
@@ -148,7 +148,7 @@ Public Class Pengirim_Browser_class
                                    "FROM " & _
                                    "   db_express.tb_exp_mst_snd " & _
                                    "WHERE " & _
-                                   "   nama = '" & escape_sql(nama_bank) & "'", ret_hasil, tbl_data)
+                                   "   nama = '" & escape_sql(nama_pengirim) & "'", ret_hasil, tbl_data)
         ' If several senders share the name, only the id from the first returned row is used.
         If tbl_data.Rows.Count > 0 Then
             Return Trim(tbl_data.Rows(0).Item("id"))
