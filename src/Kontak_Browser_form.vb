@@ -86,9 +86,9 @@ Public Class Kontak_Browser_form
     End Sub
 
     Private Sub dgvBrowser_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvBrowser.KeyDown
-        ' Codes 37 to 40 are the arrow keys; any other key moves focus to the filter box so typing
-        ' goes into the search.
-        If Not ((e.KeyCode >= 37 And e.KeyCode <= 40) Or (e.KeyCode = Keys.Enter)) Then
+        ' Keys.Left to Keys.Down are the arrow keys; any other key moves focus to the filter box so
+        ' typing goes into the search.
+        If Not ((e.KeyCode >= Keys.Left And e.KeyCode <= Keys.Down) Or (e.KeyCode = Keys.Enter)) Then
             txtFilterText.Focus()
         End If
         If e.KeyCode = Keys.Enter Then
@@ -151,7 +151,7 @@ Public Class Kontak_Browser_form
     End Sub
 
     Private Sub txtFilterText_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFilterText.KeyDown
-        If e.KeyCode >= 37 And e.KeyCode <= 40 Then
+        If e.KeyCode >= Keys.Left And e.KeyCode <= Keys.Down Then
             dgvBrowser.Focus()
         End If
         If e.KeyCode = Keys.Enter Then

@@ -81,9 +81,9 @@ Public Class Pengguna_Browser_form
         txtFilterText.Focus()
     End Sub
     Private Sub dgvBrowser_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvBrowser.KeyDown
-        ' Key codes 37 to 40 are the arrow keys. Any other key except Enter sends typing to the
+        ' Keys.Left to Keys.Down are the arrow keys. Any other key except Enter sends typing to the
         ' filter box.
-        If Not (e.KeyCode >= 37 And e.KeyCode <= 40 Or e.KeyCode = Keys.Enter) Then
+        If Not (e.KeyCode >= Keys.Left And e.KeyCode <= Keys.Down Or e.KeyCode = Keys.Enter) Then
             txtFilterText.Focus()
         End If
         If e.KeyCode = Keys.Enter Then
@@ -140,7 +140,7 @@ Public Class Pengguna_Browser_form
         Call ReloadDataFromServer()
     End Sub
     Private Sub txtFilterText_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFilterText.KeyDown
-        If e.KeyCode >= 37 And e.KeyCode <= 40 Then
+        If e.KeyCode >= Keys.Left And e.KeyCode <= Keys.Down Then
             dgvBrowser.Focus()
         End If
         If e.KeyCode = Keys.Enter Then

@@ -106,9 +106,9 @@ Public Class Pengirim_Browser_form
     End Sub
 
     Private Sub dgvBrowser_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvBrowser.KeyDown
-        ' Codes 37 to 40 are the arrow keys; any other key except Enter sends typing to the filter
-        ' box.
-        If Not ((e.KeyCode >= 37 And e.KeyCode <= 40) Or (e.KeyCode = Windows.Forms.Keys.Enter)) Then
+        ' Keys.Left to Keys.Down are the arrow keys; any other key except Enter sends typing to the
+        ' filter box.
+        If Not ((e.KeyCode >= Keys.Left And e.KeyCode <= Keys.Down) Or (e.KeyCode = Windows.Forms.Keys.Enter)) Then
             txtFilterText.Focus()
         End If
         If e.KeyCode = Windows.Forms.Keys.Enter Then
@@ -170,7 +170,7 @@ Public Class Pengirim_Browser_form
     End Sub
 
     Private Sub txtFilterText_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFilterText.KeyDown
-        If (e.KeyCode >= 37 And e.KeyCode <= 40) Then
+        If (e.KeyCode >= Keys.Left And e.KeyCode <= Keys.Down) Then
             dgvBrowser.Focus()
         End If
         If e.KeyCode = Windows.Forms.Keys.Enter Then
