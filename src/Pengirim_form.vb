@@ -151,7 +151,7 @@ Public Class Pengirim_form
         ReloadDataFromServer()
     End Sub
 
-    Private Sub Tujuan_form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub Pengirim_form_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
