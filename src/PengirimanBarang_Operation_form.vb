@@ -43,11 +43,11 @@ Public Class PengirimanBarang_Operation_form
                 txtCatatan.Text = Trim(CStr(dt.Rows(0).Item("catatan")))
 
                 cboTipeLayanan.Text = Trim(CStr(dt.Rows(0).Item("tipe_layanan")))
-                cboPengirim.Text = Trim(CStr(dt.Rows(0).Item("nama_pengirim")))
                 ' Selecting the recipient fires cboTujuanKirim_SelectedIndexChanged. That refills
-                ' address, contact, phone and e-mail from the contact record and overwrites the
-                ' sender set just above.
+                ' address, contact, phone and e-mail from the contact record and sets the
+                ' recipient's sender. The stored sender is applied after it, so the saved value wins.
                 cboTujuanKirim.Text = Trim(CStr(dt.Rows(0).Item("nama_penerima")))
+                cboPengirim.Text = Trim(CStr(dt.Rows(0).Item("nama_pengirim")))
                 ' Selecting the courier fires cboEkspedisi_SelectedIndexChanged, which sets the
                 ' payment option from the courier. The stored cara_bayar is applied after it, so
                 ' the saved value wins.

@@ -24,7 +24,7 @@ Public Class PengirimanBarangTests
         lib_data_remote.GetExecute("DELETE FROM db_express.tb_exp_trs_eks WHERE id_pengirim IN (@p0, @p1)", {"T6TS1", "T6TS2"}, hasil)
         For Each id In {"T6TK1", "T6TK2"} : Call New Ekspedisi_Operation_class().set_data(id, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "Hapus") : Next
         For Each id In {"T6TS1", "T6TS2"} : Call New Pengirim_Operation_class().set_data(id, "", "", "Hapus") : Next
-        For Each id In {"T6TR1", "T6TR2"} : Call New Kontak_Operation_class().set_data(id, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "Hapus") : Next
+        For Each id In {"T6TR1", "T6TR2", "T6TR3"} : Call New Kontak_Operation_class().set_data(id, "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "Hapus") : Next
     End Sub
 
     Private Sub Kirim(ByVal no As String, ByVal tgl As Date, ByVal tipe As String, ByVal nomor As Integer, ByVal id_ekspedisi As String, ByVal resi As String, ByVal jenis As String)
@@ -47,6 +47,16 @@ Public Class PengirimanBarangTests
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal({"15 Mar 01", "T6T Pengirim A", "T6T Penerima A", "Ani Baru", "Jl. A 2", "T6T Kurir A", "R-T6-A", "Kredit"}, _
                      {dt.Rows(0)("tgl_transaksi"), dt.Rows(0)("nama_pengirim"), dt.Rows(0)("nama_penerima"), dt.Rows(0)("kontak_penerima"), dt.Rows(0)("alamat"), dt.Rows(0)("nama_ekspedisi"), dt.Rows(0)("no_resi"), dt.Rows(0)("cara_bayar")})
+        ' The dialog shows the shipment's own sender, though its recipient, not first in the dialog's
+        ' list, has another sender since.
+        Call New Kontak_Operation_class().set_data("T6TR3", "CGK", "T6T Penerima 0", "", "", "", "", "", "", "", "", "", "", "T6TS2", "Domestik", "Y", "Simpan")
+        lib_operation.set_kontak("T6TR1", "Ani Baru", "Jl. A 2", "022-9", "ani@t6.id", "T6TS2")
+        Using f As New PengirimanBarang_Operation_form
+            f.int_operation = "Ubah"
+            f.txtNomor.Text = "T6/TES/000001"
+            f.Show()
+            Assert.Equal("T6T Pengirim A", f.cboPengirim.Text)
+        End Using
         ' "Ubah" changes everything but the number and the date; comma decimals still save the weight.
         berkoma(Sub() lib_operation.set_data("T6/TES/000001", #1/1/2002#, "Internasional", "T6TS2", "T6TR2", "T6TK2", "R-T6-B", "Tunai", "Dokumen", "Map", 1, 0.5, "", "Ubah"))
         lib_pengiriman.get_data(dt, #3/15/2001#, #3/15/2001#, "", "T6/TES/", "", "", "", "", "", 10, 0)
