@@ -50,6 +50,15 @@ Public Class MataUangTests
         End Try
     End Sub
 
+    ' The context menu of the currency list obeys the same rights as its toolbar.
+    <Fact>
+    Public Sub Menu_konteks_mengikuti_hak_toolbar()
+        Using f As New MataUang_form
+            f.Show()
+            Assert.Equal({f.btnBaru.Enabled, f.btnUbah.Enabled, f.btnHapus.Enabled, f.btnCetak.Enabled}, {f.mBaru.Enabled, f.mUbah.Enabled, f.mHapus.Enabled, f.mCetak.Enabled})
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Pemilih_mata_uang_mencari_aktif_menurut_id_atau_nama()
         simpan("T4MU1", "T4 DOLAR", "Y")
